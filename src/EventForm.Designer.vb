@@ -86,6 +86,8 @@ Partial Class EventForm
         'eventdate
         '
         Me.eventdate.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.eventdate.CustomFormat = "dd-MM-yyyy"
+        Me.eventdate.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.eventdate.Location = New System.Drawing.Point(164, 219)
         Me.eventdate.Name = "eventdate"
         Me.eventdate.Size = New System.Drawing.Size(202, 23)

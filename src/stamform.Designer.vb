@@ -1547,6 +1547,8 @@ Partial Class stamform
         '
         'forstreg
         '
+        Me.forstreg.CustomFormat = "dd-MM-yyyy"
+        Me.forstreg.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.forstreg.Location = New System.Drawing.Point(282, 148)
         Me.forstreg.Name = "forstreg"
         Me.forstreg.Size = New System.Drawing.Size(258, 23)
@@ -1554,6 +1556,8 @@ Partial Class stamform
         '
         'kobdato
         '
+        Me.kobdato.CustomFormat = "dd-MM-yyyy"
+        Me.kobdato.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.kobdato.Location = New System.Drawing.Point(286, 29)
         Me.kobdato.Name = "kobdato"
         Me.kobdato.Size = New System.Drawing.Size(254, 23)
@@ -1561,6 +1565,8 @@ Partial Class stamform
         '
         'alertlastdate1
         '
+        Me.alertlastdate1.CustomFormat = "dd-MM-yyyy"
+        Me.alertlastdate1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.alertlastdate1.Location = New System.Drawing.Point(293, 99)
         Me.alertlastdate1.Name = "alertlastdate1"
         Me.alertlastdate1.Size = New System.Drawing.Size(243, 23)
@@ -1568,6 +1574,8 @@ Partial Class stamform
         '
         'alertlastdate2
         '
+        Me.alertlastdate2.CustomFormat = "dd-MM-yyyy"
+        Me.alertlastdate2.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.alertlastdate2.Location = New System.Drawing.Point(293, 107)
         Me.alertlastdate2.Name = "alertlastdate2"
         Me.alertlastdate2.Size = New System.Drawing.Size(243, 23)
