@@ -394,7 +394,7 @@ Public Class EventForm
         If eventdate.Text = "01-01-1980" Then eventdate.Text = Now()
 
         ' Counts every EVENT node except the one whose EVENTID is "STAM", and builds a caption for
-        ' each child that has a STAMP.
+        ' each child of those events that has a STAMP.
         objnodelist = xmldoc.selectNodes("/ROOT/EVENT")
         objxmldomnode = objnodelist.nextNode()
         antal_events = 0
@@ -407,7 +407,7 @@ Public Class EventForm
                 For i = 0 To nodelist.length - 1
                     xxnode = objxmldomnode.childNodes.Item(i)
                     workerx = xxnode.getAttribute("STAMP")
-                    If workerx <> "" Then
+                    If workerx <> "" And objxmldomnode.getAttribute("EVENTID") <> "STAM" Then
                         workxxxx = objxmldomnode.getAttribute("EVENTID")
                         If Mid(MY_Language, 1, 2) = "Da" Then
                             ' The STAMP is split at the first "-" and the first space. For
