@@ -77,7 +77,7 @@ Public Class urlform
             command7.Text = "&Fjern billede fra begivenhed"
             command1.Text = "&Luk"
             Button1.Text = "Gennemse"
-            ContextMenuStrip1.Text = "Vis billede"
+            VisBilledeToolStripMenuItem.Text = "Vis billede"
 
         Else
 
@@ -106,7 +106,7 @@ Public Class urlform
             command7.Text = "&Remove picture from event"
             command1.Text = "&Close"
             Button1.Text = "Browse"
-            ContextMenuStrip1.Text = "Show picture"
+            VisBilledeToolStripMenuItem.Text = "Show picture"
 
         End If
 
