@@ -1,0 +1,42 @@
+Public Class MainFormTests
+    Inherits UiTest
+
+    Private Function StartMain() As MainForm
+        WriteSetup("English", "Test Owner", "DEMO")
+        Return Open(ClassicVehicleLogGUI.My.Forms.MainForm)
+    End Function
+
+    <Test>
+    Public Sub StartListsTheVehiclesAndShowsTheLicenceName()
+        WriteFile("MGA.xml", "<ROOT><EVENT EVENTID=""STAM""><EVENTTYPE STAMP=""STAM"" /></EVENT></ROOT>")
+        Dim main As MainForm = StartMain()
+        CollectionAssert.AreEquivalent({"MGA.xml"}, main.File1.Items)
+        Assert.AreEqual("Test Owner", main.Label6.Text)
+        Assert.AreEqual("DEMO", MY_licenseKey)
+        Assert.IsEmpty(Messages)
+    End Sub
+
+    <Test>
+    Public Sub AddWritesTheVehicleFileWithItsStamEventAndListsIt()
+        Dim main As MainForm = StartMain()
+        main.Text1.Text = "mga"
+        Raise(main, "Command3_Click")
+        StringAssert.Contains("<EVENT EVENTID=""STAM""><EVENTTYPE STAMP=""STAM"" /></EVENT>", ReadFile("MGA.xml"))
+        CollectionAssert.Contains(main.File1.Items, "MGA.xml")
+        Assert.AreEqual("", main.Text1.Text)
+    End Sub
+
+    <Test>
+    Public Sub AddRefusesABlankNameAndAnExistingVehicle()
+        WriteFile("MGA.xml", "<ROOT />")
+        Dim main As MainForm = StartMain()
+        main.Text1.Text = "  "
+        Raise(main, "Command3_Click")
+        main.Text1.Text = "MGA"
+        Raise(main, "Command3_Click")
+        Assert.AreEqual({"Type in the name of the new vehicle", "Vehicle exists - You can not add it !!"}, Messages)
+        Assert.AreEqual("<ROOT />", ReadFile("MGA.xml"))
+        Assert.AreEqual(1, IO.Directory.GetFiles(Folder, "*.xml").Length)
+        Assert.AreEqual(1, main.File1.Items.Count)
+    End Sub
+End Class

@@ -1,0 +1,97 @@
+Imports System.Reflection
+
+''' <summary>
+''' Runs the program's forms under NUnit: answers the message boxes they open, calls their
+''' private handlers, and keeps the program folder's files.
+''' </summary>
+Public Module Ui
+    Public ReadOnly Folder As String = ClassicVehicleLogGUI.My.Application.Info.DirectoryPath
+    ''' <summary>The texts of the message boxes shown since the test began.</summary>
+    Public ReadOnly Messages As New List(Of String)
+    ''' <summary>Answers for the next Yes/No boxes; a box with none left is answered OK.</summary>
+    Public ReadOnly Answers As New Queue(Of DialogResult)
+    Private WithEvents Watch As Timer
+
+    ''' <summary>
+    ''' A timer of the test's own thread ticks inside each message box's modal loop.
+    ''' </summary>
+    Public Sub BeginTest()
+        Messages.Clear()
+        Answers.Clear()
+        Watch = New Timer With {.Interval = 20}
+        Watch.Start()
+    End Sub
+
+    Public Sub EndTest()
+        Watch.Dispose()
+        For Each form As PropertyInfo In GetType(ClassicVehicleLogGUI.My.MyProject.MyForms).GetProperties()
+            form.SetValue(ClassicVehicleLogGUI.My.Forms, Nothing)
+        Next
+        For Each name As String In IO.Directory.GetFiles(Folder, "*.xml").Concat({IO.Path.Combine(Folder, "setup.xxml")})
+            IO.File.Delete(name)
+        Next
+    End Sub
+
+    Private Sub Watch_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Watch.Tick
+        For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name.Contains("MessageBox")).ToList()
+            Messages.Add(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+            box.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Calls a form's private handler as its event would.
+    ''' </summary>
+    Public Sub Raise(ByVal target As Object, ByVal handler As String, Optional ByVal args As EventArgs = Nothing)
+        Try
+            target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(target, {target, If(args, EventArgs.Empty)})
+        Catch ex As TargetInvocationException
+            Throw ex.InnerException
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Shows a form and lets its Shown event run.
+    ''' </summary>
+    Public Function Open(Of T As Form)(ByVal form As T) As T
+        form.Show()
+        Application.DoEvents()
+        Return form
+    End Function
+
+    Public Sub WriteFile(ByVal name As String, ByVal text As String)
+        IO.File.WriteAllText(IO.Path.Combine(Folder, name), text)
+    End Sub
+
+    Public Function ReadFile(ByVal name As String) As String
+        Return IO.File.ReadAllText(IO.Path.Combine(Folder, name))
+    End Function
+
+    Public Function Exists(ByVal name As String) As Boolean
+        Return IO.File.Exists(IO.Path.Combine(Folder, name))
+    End Function
+
+    ''' <summary>
+    ''' setup.xxml as the setup window writes it.
+    ''' </summary>
+    Public Sub WriteSetup(ByVal language As String, ByVal licenseName As String, ByVal licenseKey As String, Optional ByVal welcome As String = "")
+        WriteFile("setup.xxml", "<ROOT><EVENT EVENTID=""STAM""><EVENTTYPE STAMP=""STAM"" /><LANGUAGE>" & language & "</LANGUAGE><LICENSENAME>" & licenseName &
+                  "</LICENSENAME><LICENSEKEY>" & licenseKey & "</LICENSEKEY><WELCOME>" & welcome & "</WELCOME></EVENT></ROOT>")
+    End Sub
+End Module
+
+''' <summary>
+''' Each test begins with no message boxes answered and ends with the program's forms closed
+''' and its files gone.
+''' </summary>
+Public MustInherit Class UiTest
+    <SetUp>
+    Public Sub BeginEach()
+        BeginTest()
+    End Sub
+
+    <TearDown>
+    Public Sub EndEach()
+        EndTest()
+    End Sub
+End Class
