@@ -275,7 +275,7 @@ xxx:
                         End If
                         If xnode.nodeName = nodenavn Then
                             mytext = xnode.text
-                            If styre_flag <> "NYESTE" Then
+                            If styre_flag <> "NYESTE" And styre_flag <> "MAX" Then
                                 FindNodeText = mytext
                             End If
 
@@ -305,8 +305,8 @@ xxx:
                                     If styre_flag = "MAX" And Eventid = "?" Then
 
                                     End If
-                                    wmax = mytext
-                                    FindNodeText = wmax
+                                    wmax = wtext
+                                    FindNodeText = mytext
 
                                     If styre_flag = "MAX" And Eventid = "?" Then
 
