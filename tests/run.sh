@@ -17,4 +17,4 @@ summary=$(grep -m1 "Test Count:" "$out/console.txt") || { echo "0 passed, 1 fail
 passed=$(sed -E 's/.*Passed: ([0-9]+).*/\1/' <<<"$summary")
 failed=$(sed -E 's/.*Failed: ([0-9]+).*/\1/' <<<"$summary")
 echo "$passed passed, $failed failed"
-[ "$failed" -eq 0 ]
+grep -q "Overall result: Passed" "$out/console.txt"
