@@ -72,6 +72,27 @@ Public Module Ui
     End Function
 
     ''' <summary>
+    ''' Runs an action with the stand-ins in stubs/ writing what they are given to a file, and
+    ''' returns its lines.
+    ''' </summary>
+    Public Function StandInCalls(ByVal action As Action) As String()
+        Dim log As String = IO.Path.Combine(Folder, "standins.log")
+        IO.File.Delete(log)
+        Environment.SetEnvironmentVariable("STUB_LOG", log)
+        Try
+            action()
+        Finally
+            Environment.SetEnvironmentVariable("STUB_LOG", Nothing)
+        End Try
+        Dim waited As Stopwatch = Stopwatch.StartNew()
+        While Not IO.File.Exists(log) AndAlso waited.ElapsedMilliseconds < 10000
+            Threading.Thread.Sleep(50)
+        End While
+        Threading.Thread.Sleep(200)
+        Return If(IO.File.Exists(log), IO.File.ReadAllLines(log), {})
+    End Function
+
+    ''' <summary>
     ''' setup.xxml as the setup window writes it.
     ''' </summary>
     Public Sub WriteSetup(ByVal language As String, ByVal licenseName As String, ByVal licenseKey As String, Optional ByVal welcome As String = "")
