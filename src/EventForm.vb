@@ -1265,16 +1265,17 @@ Public Class EventForm
                         ' begivenheden er udfyldt "korrekt"
 
                         If Val(eventkm.Text) < 1 Then eventkm.Text = "?"
-                        ' With the "DEMO" key, creating stops once MY_antalevents exceeds 10. With
-                        ' "ILLEGAL" it stops once it exceeds 1.
-                        If MY_antalevents > 10 And MY_licenseKey = "DEMO" Then
+                        ' With the "DEMO" key, creating stops once the vehicle has 10 events. With
+                        ' "ILLEGAL" it stops once it has 1.
+                        If MY_antalevents >= 10 And MY_licenseKey = "DEMO" Then
                             If Mid(MY_Language, 1, 2) = "Da" Then
                                 MsgBox("Max 10 begivenheder i DEMO-versionen")
                             Else
                                 MsgBox("Sorry, max 10 events in this DEMO-version. Consider a full version !")
                             End If
+                            Error_Flag = "Y"
                         Else
-                            If MY_antalevents > 1 And MY_licenseKey = "ILLEGAL" Then
+                            If MY_antalevents >= 1 And MY_licenseKey = "ILLEGAL" Then
                                 MsgBox(MY_licenseKey)
                                 If Mid(MY_Language, 1, 2) = "Da" Then
                                     MsgBox("Der er ingen gyldig licens-information. Du skal have en licens !")
