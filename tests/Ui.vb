@@ -93,6 +93,48 @@ Public Module Ui
     End Function
 
     ''' <summary>
+    ''' Starts the program with a setup and one vehicle, MGA, and opens that vehicle as a
+    ''' double-click in the main window's list does.
+    ''' </summary>
+    Public Function OpenVehicle(ByVal events As String, Optional ByVal language As String = "English") As stamform
+        WriteSetup(language, "Test Owner", "DEMO")
+        WriteFile("MGA.xml", "<ROOT>" & events & "</ROOT>")
+        Dim main As MainForm = Open(ClassicVehicleLogGUI.My.Forms.MainForm)
+        main.File1.SelectedItem = "MGA.xml"
+        Raise(main, "File1_Click")
+        Raise(main, "File1_DoubleClick")
+        Application.DoEvents()
+        Return ClassicVehicleLogGUI.My.Forms.stamform
+    End Function
+
+    ''' <summary>
+    ''' A click on a row of one of the vehicle screen's event grids.
+    ''' </summary>
+    Public Sub ClickRow(ByVal vehicle As stamform, ByVal grid As DataGridView, ByVal row As Integer)
+        grid.CurrentCell = grid.Rows(row).Cells(0)
+        Raise(vehicle, grid.Name & "_CellClick", New DataGridViewCellEventArgs(0, row))
+    End Sub
+
+    ''' <summary>
+    ''' Picks an item of the grid menu that opens the event screen, and lets it be shown.
+    ''' </summary>
+    Public Function OpenEvent(ByVal vehicle As stamform, ByVal menuHandler As String) As EventForm
+        Raise(vehicle, menuHandler)
+        Application.DoEvents()
+        Return ClassicVehicleLogGUI.My.Forms.EventForm
+    End Function
+
+    ''' <summary>
+    ''' An event as EventForm writes it.
+    ''' </summary>
+    Public Function EventXml(ByVal type As String, ByVal day As String, ByVal mileage As String, ByVal text As String, ByVal price As String, Optional ByVal more As String = "") As String
+        Return "<EVENT EVENTID=""" & type & """><EVENTTYPE STAMP=""" & type & "-" & day & " " & mileage & """ /><MILAGE>" & mileage & "</MILAGE><DATE>" & day &
+            "</DATE><TEXT>" & text & "</TEXT><PRICE>" & price & "</PRICE>" & more & "</EVENT>"
+    End Function
+
+    Public Const Stam As String = "<EVENT EVENTID=""STAM""><EVENTTYPE STAMP=""STAM"" /><MARK_MODEL>MG A</MARK_MODEL><KM_OR_MILES>K</KM_OR_MILES></EVENT>"
+
+    ''' <summary>
     ''' setup.xxml as the setup window writes it.
     ''' </summary>
     Public Sub WriteSetup(ByVal language As String, ByVal licenseName As String, ByVal licenseKey As String, Optional ByVal welcome As String = "")
