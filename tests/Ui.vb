@@ -127,7 +127,7 @@ Public Module Ui
     ''' <summary>
     ''' An event as EventForm writes it.
     ''' </summary>
-    Public Function EventXml(ByVal type As String, ByVal day As String, ByVal mileage As String, ByVal text As String, ByVal price As String, Optional ByVal more As String = "") As String
+    Public Function EventXml(ByVal type As String, ByVal day As String, ByVal mileage As String, ByVal text As String, ByVal price As String, Optional ByVal more As String = "<QUANTITY></QUANTITY><MILAGE_START></MILAGE_START>") As String
         Return "<EVENT EVENTID=""" & type & """><EVENTTYPE STAMP=""" & type & "-" & day & " " & mileage & """ /><MILAGE>" & mileage & "</MILAGE><DATE>" & day &
             "</DATE><TEXT>" & text & "</TEXT><PRICE>" & price & "</PRICE>" & more & "</EVENT>"
     End Function

@@ -1,0 +1,121 @@
+''' <summary>
+''' The event screen, opened from the vehicle screen's grid menu as a user opens it.
+''' </summary>
+Public Class EventTests
+    Inherits UiTest
+
+    Private ReadOnly Events As String = Stam & EventXml("LOG", "01-03-2020", "39000", "Bought it", "100") & EventXml("REPAIR", "01-06-2021", "42000", "Brakes", "250")
+
+    ''' <summary>The event screen in create mode, from a click on the first Log row.</summary>
+    Private Function CreateLog(ByVal vehicle As stamform) As EventForm
+        ClickRow(vehicle, vehicle.DataGridView_log, 0)
+        Return OpenEvent(vehicle, "ToolStripMenuItem2_Click_1")
+    End Function
+
+    Private Sub Fill(ByVal screen As EventForm, ByVal day As Date, ByVal mileage As String, ByVal text As String, ByVal price As String)
+        screen.eventdate.Value = day
+        screen.eventkm.Text = mileage
+        screen.eventtext.Text = text
+        screen.eventpris.Text = price
+    End Sub
+
+    <Test>
+    Public Sub CreateWritesTheEventPlacedByDateAndTheVehicleShowsIt()
+        Dim vehicle As stamform = OpenVehicle(Events)
+        Dim screen As EventForm = CreateLog(vehicle)
+        Assert.IsTrue(screen.log_option.Checked)
+        Fill(screen, New Date(2021, 1, 10), "41000", "Winter drive", "120")
+        Raise(screen, "command2_Click")
+
+        Assert.AreEqual({"Event has been added !"}, Messages)
+        Assert.IsTrue(screen.IsDisposed)
+        StringAssert.Contains(EventXml("LOG", "01-03-2020", "39000", "Bought it", "100") & EventXml("LOG", "10-01-2021", "41000", "Winter drive", "120") &
+                              "<EVENT EVENTID=""REPAIR"">", ReadFile("MGA.xml"))
+        Raise(vehicle, "stamform_Activated")
+        Assert.AreEqual("Winter drive", vehicle.DataGridView_log.Rows(1).Cells(2).Value)
+        Assert.AreEqual(3, MY_antalevents)
+    End Sub
+
+    <Test>
+    Public Sub CreateRefusesADuplicateABlankTextADecimalPriceAndNoMileage()
+        Dim vehicle As stamform = OpenVehicle(Events)
+        Dim screen As EventForm = CreateLog(vehicle)
+        Fill(screen, New Date(2020, 3, 1), "39000", "Again", "100")
+        Raise(screen, "command2_Click")
+        Fill(screen, New Date(2021, 1, 10), "41000", "", "100")
+        Raise(screen, "command2_Click")
+        Fill(screen, New Date(2021, 1, 10), "41000", "Oil", "12.50")
+        Raise(screen, "command2_Click")
+        Fill(screen, New Date(2021, 1, 10), "0", "Oil", "12")
+        Raise(screen, "command2_Click")
+
+        Assert.AreEqual({"There is already an event of the same type at the same date and mileage", "Text can not be blank",
+                         "Error in price. Must be a whole number. No decimals or thousand-separator",
+                         "Error in mileage (0). Must be a whole number. No decimals or thousand-separators. If the milage is unknown, you can use the value ?"}, Messages)
+        Assert.AreEqual("<ROOT>" & Events & "</ROOT>", ReadFile("MGA.xml"))
+    End Sub
+
+    <Test>
+    Public Sub EditModeShowsTheEventAndUpdateWritesTheChangedText()
+        Dim vehicle As stamform = OpenVehicle(Events)
+        ClickRow(vehicle, vehicle.DataGridView_log, 0)
+        Dim screen As EventForm = OpenEvent(vehicle, "ToolStripMenuItem1_Click")
+        Assert.AreEqual(New Date(2020, 3, 1), screen.eventdate.Value.Date)
+        Assert.AreEqual({"39000", "Bought it", "100"}, {screen.eventkm.Text, screen.eventtext.Text, screen.eventpris.Text})
+        Assert.IsFalse(screen.command2.Visible)
+
+        screen.eventtext.Text = "Bought it in Leeds"
+        Raise(screen, "command3_Click")
+        Assert.AreEqual({"Event has been updated !"}, Messages)
+        StringAssert.Contains("<TEXT>Bought it in Leeds</TEXT><PRICE>100</PRICE>", ReadFile("MGA.xml"))
+    End Sub
+
+    <Test>
+    Public Sub DeleteModeRemovesTheEvent()
+        Dim vehicle As stamform = OpenVehicle(Events)
+        ClickRow(vehicle, vehicle.DataGridView_rep, 0)
+        Dim screen As EventForm = OpenEvent(vehicle, "ToolStripMenuItem3_Click")
+        Assert.AreEqual("Brakes", screen.eventtext.Text)
+        Answers.Enqueue(DialogResult.Yes)
+        Raise(screen, "command4_Click")
+        Assert.AreEqual({"Are you sure that you will delete this event ?", "Event is deleted !"}, Messages)
+        StringAssert.EndsWith("<ROOT>" & Stam & EventXml("LOG", "01-03-2020", "39000", "Bought it", "100") & "</ROOT>", ReadFile("MGA.xml"))
+    End Sub
+
+    <Test>
+    Public Sub FuellingSuggestsTheHighestStartMileageAndShowsTheConsumption()
+        Dim vehicle As stamform = OpenVehicle(Stam & EventXml("FUELLING", "15-07-2021", "43000", "Tank", "300", "<QUANTITY>30</QUANTITY><MILAGE_START>42700</MILAGE_START>") &
+                                              EventXml("FUELLING", "01-08-2021", "?", "Tank", "280"))
+        ClickRow(vehicle, vehicle.DataGridView_tankning, 0)
+        Dim screen As EventForm = OpenEvent(vehicle, "ToolStripMenuItem1_Click")
+        Assert.AreEqual((10).ToString("0.00"), screen.km_per_liter.Text)
+        screen.Close()
+
+        screen = OpenEvent(vehicle, "ToolStripMenuItem2_Click_1")
+        Assert.IsTrue(screen.tankning_option.Checked)
+        Raise(screen, "antal_litre_GotFocus")
+        Assert.AreEqual("43000", screen.km_start.Text)
+    End Sub
+
+    <Test>
+    Public Sub TheTrialKeyRefusesAnEleventhEvent()
+        Dim tenEvents As String = String.Concat(Enumerable.Range(1, 10).Select(Function(day) EventXml("LOG", day.ToString("00") & "-03-2020", CStr(39000 + day), "Day", "0")))
+        Dim vehicle As stamform = OpenVehicle(Stam & tenEvents)
+        Dim screen As EventForm = CreateLog(vehicle)
+        Fill(screen, New Date(2021, 1, 10), "41000", "One more", "0")
+        Raise(screen, "command2_Click")
+        Assert.AreEqual({"Sorry, max 10 events in this DEMO-version. Consider a full version !"}, Messages)
+        Assert.AreEqual("<ROOT>" & Stam & tenEvents & "</ROOT>", ReadFile("MGA.xml"))
+    End Sub
+
+    <Test>
+    Public Sub AnIllegalCopyRefusesASecondEvent()
+        Dim vehicle As stamform = OpenVehicle(Stam & EventXml("LOG", "01-03-2020", "39000", "Bought it", "100"))
+        MY_licenseKey = "ILLEGAL"
+        Dim screen As EventForm = CreateLog(vehicle)
+        Fill(screen, New Date(2021, 1, 10), "41000", "One more", "0")
+        Raise(screen, "command2_Click")
+        Assert.AreEqual({"ILLEGAL", "Sorry, there is no valid licensing information entered in setup. You need to obtain a license"}, Messages)
+        StringAssert.DoesNotContain("One more", ReadFile("MGA.xml"))
+    End Sub
+End Class
