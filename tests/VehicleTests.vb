@@ -40,3 +40,72 @@ Public Class VehicleTests
         Return grid.Rows(index).Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value).Trim()).ToArray()
     End Function
 End Class
+
+Public Class VehicleEditTests
+    Inherits UiTest
+
+    <Test>
+    Public Sub SaveWritesTheBasicInformation()
+        Dim vehicle As stamform = OpenVehicle(Stam)
+        vehicle.markmodel.Text = "MG B"
+        vehicle.RadioButton2.Checked = True
+        vehicle.Regno.Text = "AB 12 345"
+        vehicle.kobdato.Value = New Date(2020, 6, 15)
+        vehicle.alertwhat1.Text = "Oil change"
+        vehicle.alertmonths1.Text = "12"
+        Raise(vehicle, "Button3_Click")
+        Assert.AreEqual({"Basic information has been updated"}, Messages)
+        Dim saved As String = ReadFile("MGA.xml")
+        For Each field As String In {"<MARK_MODEL>MG B</MARK_MODEL><KM_OR_MILES>M</KM_OR_MILES>", "<REGNO>AB 12 345</REGNO>", "<DATE_BOUGTH>15-06-2020</DATE_BOUGTH>",
+                                     "<LICENSEOWNER>Test Owner</LICENSEOWNER>", "<ALERTWHAT1>Oil change</ALERTWHAT1><ALERTMONTHS1>12</ALERTMONTHS1>"}
+            StringAssert.Contains(field, saved)
+        Next
+    End Sub
+
+    <Test>
+    Public Sub SaveRefusesAnIntervalWithoutItsTaskAndNoUnit()
+        Dim vehicle As stamform = OpenVehicle("<EVENT EVENTID=""STAM""><EVENTTYPE STAMP=""STAM"" /></EVENT>")
+        vehicle.RadioButton1.Checked = True
+        vehicle.alertmilage2.Text = "5000"
+        Raise(vehicle, "Button3_Click")
+        vehicle.alertmilage2.Text = ""
+        vehicle.RadioButton1.Checked = False
+        Raise(vehicle, "Button3_Click")
+        Assert.AreEqual({"You have to identify the task in 'what should be done' if you fill in service intervals !",
+                         "You have to fill in, if it is in Miles (M) or KM (K) "}, Messages)
+        Assert.AreEqual("<ROOT><EVENT EVENTID=""STAM""><EVENTTYPE STAMP=""STAM"" /></EVENT></ROOT>", ReadFile("MGA.xml"))
+    End Sub
+
+    <Test>
+    Public Sub CloseWithUnsavedChangesAsksAndYesSaves()
+        Dim vehicle As stamform = OpenVehicle(Stam)
+        vehicle.markmodel.Text = "MG B"
+        Answers.Enqueue(DialogResult.Yes)
+        Raise(vehicle, "Button1_Click")
+        Assert.AreEqual({"You have changed settings for this vehicle ! Will you save these changes ?", "Basic information has been updated"}, Messages)
+        StringAssert.Contains("<MARK_MODEL>MG B</MARK_MODEL>", ReadFile("MGA.xml"))
+        Assert.IsTrue(vehicle.IsDisposed)
+    End Sub
+
+    <Test>
+    Public Sub DeleteRemovesTheVehicleFileAndHasTheMainWindowReload()
+        Dim vehicle As stamform = OpenVehicle(Stam)
+        Answers.Enqueue(DialogResult.Yes)
+        Raise(vehicle, "Button4_Click")
+        Assert.IsFalse(Exists("MGA.xml"))
+        Assert.AreEqual("X", main_panel_control)
+        Assert.IsTrue(vehicle.IsDisposed)
+        Raise(ClassicVehicleLogGUI.My.Forms.MainForm, "Form1_Activated")
+        Assert.IsEmpty(ClassicVehicleLogGUI.My.Forms.MainForm.File1.Items)
+    End Sub
+
+    <Test>
+    Public Sub AGridClickKeysTheEventInEnglishFromTheDanishCombinedGrid()
+        Dim vehicle As stamform = OpenVehicle(Stam & EventXml("LOG", "01-03-2020", "39000", "Bought it", "100") & EventXml("FUELLING", "15-07-2021", "43000", "Tank", "300"), "Dansk")
+        ClickRow(vehicle, vehicle.DataGridView_all, 1)
+        Assert.AreEqual("TANKNING", vehicle.DataGridView_all.Rows(1).Cells(0).Value)
+        Assert.AreEqual({"FUELLING", "FUELLING-15-07-2021 43000"}, {MY_ChoiceX, MY_Event_KeyX})
+        ClickRow(vehicle, vehicle.DataGridView_log, 0)
+        Assert.AreEqual({"LOG", "LOG-01-03-2020 39000"}, {MY_ChoiceX, MY_Event_KeyX})
+    End Sub
+End Class
