@@ -40,3 +40,29 @@ Public Class MainFormTests
         Assert.AreEqual(1, main.File1.Items.Count)
     End Sub
 End Class
+
+Public Class MainFormClickTests
+    Inherits UiTest
+
+    <Test>
+    Public Sub AClickOnAVehicleWhosePictureIsGoneClearsThePicture()
+        WriteSetup("English", "Test Owner", "DEMO")
+        WriteFile("MGA.xml", "<ROOT><EVENT EVENTID=""STAM""><EVENTTYPE STAMP=""STAM"" /><WELCOME>gone.jpg</WELCOME></EVENT></ROOT>")
+        Dim main As MainForm = Open(ClassicVehicleLogGUI.My.Forms.MainForm)
+        main.PictureBox1.Image = New Drawing.Bitmap(4, 4)
+        main.File1.SelectedItem = "MGA.xml"
+        Raise(main, "File1_Click")
+        Assert.IsNull(main.PictureBox1.Image)
+        Assert.AreEqual("MGA", VehichleNameX)
+    End Sub
+
+    <Test>
+    Public Sub AClickOnAFileThatIsNotAVehicleSaysUnknownVehicle()
+        WriteSetup("English", "Test Owner", "DEMO")
+        WriteFile("NOTES.xml", "shopping list")
+        Dim main As MainForm = Open(ClassicVehicleLogGUI.My.Forms.MainForm)
+        main.File1.SelectedItem = "NOTES.xml"
+        Raise(main, "File1_Click")
+        Assert.AreEqual({"Unknown vehicle"}, Messages)
+    End Sub
+End Class
