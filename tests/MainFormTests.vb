@@ -1,11 +1,6 @@
 Public Class MainFormTests
     Inherits UiTest
 
-    Private Function StartMain() As MainForm
-        WriteSetup("English", "Test Owner", "DEMO")
-        Return Open(ClassicVehicleLogGUI.My.Forms.MainForm)
-    End Function
-
     <Test>
     Public Sub StartListsTheVehiclesAndShowsTheLicenceName()
         WriteFile("MGA.xml", "<ROOT><EVENT EVENTID=""STAM""><EVENTTYPE STAMP=""STAM"" /></EVENT></ROOT>")
@@ -46,9 +41,8 @@ Public Class MainFormClickTests
 
     <Test>
     Public Sub AClickOnAVehicleWhosePictureIsGoneClearsThePicture()
-        WriteSetup("English", "Test Owner", "DEMO")
         WriteFile("MGA.xml", "<ROOT><EVENT EVENTID=""STAM""><EVENTTYPE STAMP=""STAM"" /><WELCOME>gone.jpg</WELCOME></EVENT></ROOT>")
-        Dim main As MainForm = Open(ClassicVehicleLogGUI.My.Forms.MainForm)
+        Dim main As MainForm = StartMain()
         main.PictureBox1.Image = New Drawing.Bitmap(4, 4)
         main.File1.SelectedItem = "MGA.xml"
         Raise(main, "File1_Click")
@@ -58,9 +52,8 @@ Public Class MainFormClickTests
 
     <Test>
     Public Sub AClickOnAFileThatIsNotAVehicleSaysUnknownVehicle()
-        WriteSetup("English", "Test Owner", "DEMO")
         WriteFile("NOTES.xml", "shopping list")
-        Dim main As MainForm = Open(ClassicVehicleLogGUI.My.Forms.MainForm)
+        Dim main As MainForm = StartMain()
         main.File1.SelectedItem = "NOTES.xml"
         Raise(main, "File1_Click")
         Assert.AreEqual({"Unknown vehicle"}, Messages)

@@ -38,9 +38,8 @@ Public Class SetupTests
 
     <Test>
     Public Sub AKeyThatDoesNotFitTheNameLeavesAnIllegalCopy()
-        WriteSetup("English", "Test Owner", "DEMO")
         WriteFile("MGA.xml", "<ROOT><EVENT EVENTID=""STAM""><EVENTTYPE STAMP=""STAM"" /></EVENT></ROOT>")
-        Dim main As MainForm = Open(ClassicVehicleLogGUI.My.Forms.MainForm)
+        Dim main As MainForm = StartMain()
         Save(OpenSetup(main), "English", "Test Owner", "WRONG")
         Assert.AreEqual(" Illegal copy ", main.Label6.Text)
         Assert.AreEqual("ILLEGAL", MY_licenseKey)
@@ -53,8 +52,7 @@ Public Class SetupTests
 
     <Test>
     Public Sub AboutShowsNameLineAndVersion()
-        WriteSetup("English", "Test Owner", "DEMO")
-        Raise(Open(ClassicVehicleLogGUI.My.Forms.MainForm), "OmToolStripMenuItem_Click")
+        Raise(StartMain(), "OmToolStripMenuItem_Click")
         Dim about As omform = Application.OpenForms.OfType(Of omform).Single()
         Assert.AreEqual("ClassicVehicleLog", about.Label2.Text)
         Assert.AreEqual("An electronic logbook written by an enthusiast for enthusiasts", about.Label7.Text)
@@ -63,8 +61,7 @@ Public Class SetupTests
 
     <Test>
     Public Sub HelpHandsTheHelpFileOfTheLanguageToNotepad()
-        WriteSetup("English", "Test Owner", "DEMO")
-        Dim main As MainForm = Open(ClassicVehicleLogGUI.My.Forms.MainForm)
+        Dim main As MainForm = StartMain()
         Dim english As String() = StandInCalls(Sub() Raise(main, "VisDokToolStripMenuItem_Click"))
         MY_Language = "Dansk"
         Dim danish As String() = StandInCalls(Sub() Raise(main, "VisDokToolStripMenuItem_Click"))

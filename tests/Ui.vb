@@ -93,13 +93,21 @@ Public Module Ui
     End Function
 
     ''' <summary>
+    ''' Starts the program with setup.xxml as the setup window writes it, with the trial key.
+    ''' </summary>
+    Public Function StartMain(Optional ByVal language As String = "English") As MainForm
+        WriteFile("setup.xxml", "<ROOT><EVENT EVENTID=""STAM""><EVENTTYPE STAMP=""STAM"" /><LANGUAGE>" & language &
+                  "</LANGUAGE><LICENSENAME>Test Owner</LICENSENAME><LICENSEKEY>DEMO</LICENSEKEY><WELCOME></WELCOME></EVENT></ROOT>")
+        Return Open(ClassicVehicleLogGUI.My.Forms.MainForm)
+    End Function
+
+    ''' <summary>
     ''' Starts the program with a setup and one vehicle, MGA, and opens that vehicle as a
     ''' double-click in the main window's list does.
     ''' </summary>
     Public Function OpenVehicle(ByVal events As String, Optional ByVal language As String = "English") As stamform
-        WriteSetup(language, "Test Owner", "DEMO")
         WriteFile("MGA.xml", "<ROOT>" & events & "</ROOT>")
-        Dim main As MainForm = Open(ClassicVehicleLogGUI.My.Forms.MainForm)
+        Dim main As MainForm = StartMain(language)
         main.File1.SelectedItem = "MGA.xml"
         Raise(main, "File1_Click")
         Raise(main, "File1_DoubleClick")
@@ -133,14 +141,6 @@ Public Module Ui
     End Function
 
     Public Const Stam As String = "<EVENT EVENTID=""STAM""><EVENTTYPE STAMP=""STAM"" /><MARK_MODEL>MG A</MARK_MODEL><KM_OR_MILES>K</KM_OR_MILES></EVENT>"
-
-    ''' <summary>
-    ''' setup.xxml as the setup window writes it.
-    ''' </summary>
-    Public Sub WriteSetup(ByVal language As String, ByVal licenseName As String, ByVal licenseKey As String, Optional ByVal welcome As String = "")
-        WriteFile("setup.xxml", "<ROOT><EVENT EVENTID=""STAM""><EVENTTYPE STAMP=""STAM"" /><LANGUAGE>" & language & "</LANGUAGE><LICENSENAME>" & licenseName &
-                  "</LICENSENAME><LICENSEKEY>" & licenseKey & "</LICENSEKEY><WELCOME>" & welcome & "</WELCOME></EVENT></ROOT>")
-    End Sub
 End Module
 
 ''' <summary>
