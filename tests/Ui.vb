@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Runs the program's forms under NUnit: answers the message boxes they open, calls their
 ''' private handlers, and keeps the program folder's files.
