@@ -1619,8 +1619,8 @@ Public Class EventForm
 
     ''' <summary>
     ''' Fills the three preview boxes from consecutive url_tab rows: the scroll value, value + 1 and
-    ''' value + 2. A bare file name, one with no backslash, is looked up in the program folder. Any
-    ''' error jumps to the end, so boxes not reached yet stay empty.
+    ''' value + 2. A bare file name, one with no path separator (a backslash on Windows), is looked
+    ''' up in the program folder. Any error jumps to the end, so boxes not reached yet stay empty.
     ''' </summary>
     Private Sub Label1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label1.TextChanged
 
@@ -1640,8 +1640,8 @@ Public Class EventForm
         ' found. For example, with 5 pictures the value can be 5, and the second and third boxes
         ' then read rows 6 and 7, which hold whatever EventForm_Load or an earlier event left
         ' there.
-        If InStr(url_tab(wcnt, 1), "\") = 0 Then
-            wpath = My.Application.Info.DirectoryPath & "\" & url_tab(wcnt, 1)
+        If InStr(url_tab(wcnt, 1), IO.Path.DirectorySeparatorChar) = 0 Then
+            wpath = My.Application.Info.DirectoryPath & IO.Path.DirectorySeparatorChar & url_tab(wcnt, 1)
         Else
             wpath = url_tab(wcnt, 1)
         End If
@@ -1660,8 +1660,8 @@ Public Class EventForm
         End If
 
         '-------------------------------
-        If InStr(url_tab(wcnt + 1, 1), "\") = 0 Then
-            wpath = My.Application.Info.DirectoryPath & "\" & url_tab(wcnt + 1, 1)
+        If InStr(url_tab(wcnt + 1, 1), IO.Path.DirectorySeparatorChar) = 0 Then
+            wpath = My.Application.Info.DirectoryPath & IO.Path.DirectorySeparatorChar & url_tab(wcnt + 1, 1)
         Else
             wpath = url_tab(wcnt + 1, 1)
         End If
@@ -1678,8 +1678,8 @@ Public Class EventForm
         End If
         '
         '--------------------------------
-        If InStr(url_tab(wcnt + 2, 1), "\") = 0 Then
-            wpath = My.Application.Info.DirectoryPath & "\" & url_tab(wcnt + 2, 1)
+        If InStr(url_tab(wcnt + 2, 1), IO.Path.DirectorySeparatorChar) = 0 Then
+            wpath = My.Application.Info.DirectoryPath & IO.Path.DirectorySeparatorChar & url_tab(wcnt + 2, 1)
         Else
             wpath = url_tab(wcnt + 2, 1)
         End If
@@ -1733,8 +1733,8 @@ Picture_Not_There:
         If LTrim(RTrim(url_tab(wcnt, 1))) <> "" Then
             MyFile = Dir(url_tab(wcnt, 1), vbNormal)   ' Hent første fil i den aktuelle mappe.
             Path = url_tab(wcnt, 1)
-            If InStr(Path, "\") = 0 And Len(Path) > 0 Then
-                Path = My.Application.Info.DirectoryPath & "\" & Path
+            If InStr(Path, IO.Path.DirectorySeparatorChar) = 0 And Len(Path) > 0 Then
+                Path = My.Application.Info.DirectoryPath & IO.Path.DirectorySeparatorChar & Path
             Else
                 Path = url_tab(wcnt, 1)
             End If
@@ -1763,8 +1763,8 @@ Picture_Not_There:
         If LTrim(RTrim(url_tab(wcnt + 1, 1))) <> "" Then
             MyFile = Dir(url_tab(wcnt + 1, 1), vbNormal)   ' Hent første fil i den aktuelle mappe.
             Path = url_tab(wcnt + 1, 1)
-            If InStr(Path, "\") = 0 And Len(Path) > 0 Then
-                Path = My.Application.Info.DirectoryPath & "\" & Path
+            If InStr(Path, IO.Path.DirectorySeparatorChar) = 0 And Len(Path) > 0 Then
+                Path = My.Application.Info.DirectoryPath & IO.Path.DirectorySeparatorChar & Path
             Else
                 Path = url_tab(wcnt + 1, 1)
             End If
@@ -1791,8 +1791,8 @@ Picture_Not_There:
         If LTrim(RTrim(url_tab(wcnt + 2, 1))) <> "" Then
             MyFile = Dir(url_tab(wcnt + 2, 1), vbNormal)   ' Hent første fil i den aktuelle mappe.
             Path = url_tab(wcnt + 2, 1)
-            If InStr(Path, "\") = 0 And Len(Path) > 0 Then
-                Path = My.Application.Info.DirectoryPath & "\" & Path
+            If InStr(Path, IO.Path.DirectorySeparatorChar) = 0 And Len(Path) > 0 Then
+                Path = My.Application.Info.DirectoryPath & IO.Path.DirectorySeparatorChar & Path
             Else
                 Path = url_tab(wcnt + 2, 1)
             End If

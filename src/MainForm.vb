@@ -77,10 +77,10 @@ Public Class MainForm
             MYlicensekey = Val(FindNodeText("/ROOT/EVENT", "STAM", "LICENSEKEY", "?"))
             MY_licenseKey = UCase(FindNodeText("/ROOT/EVENT", "STAM", "LICENSEKEY", "?"))
 
-            ' A WELCOME value with no backslash is taken as relative to the program folder. For
-            ' example, "car.jpg" becomes the program folder plus "\car.jpg".
-            If InStr(connectionString, "\") = 0 Then
-                picfile = My.Application.Info.DirectoryPath + "\" + connectionString
+            ' A WELCOME value with no path separator (a backslash on Windows) is taken as relative to
+            ' the program folder. For example, "car.jpg" becomes the program folder plus "\car.jpg".
+            If InStr(connectionString, IO.Path.DirectorySeparatorChar) = 0 Then
+                picfile = My.Application.Info.DirectoryPath + IO.Path.DirectorySeparatorChar + connectionString
             Else
                 picfile = connectionString
             End If
@@ -416,8 +416,8 @@ nopicfile:
 
             ' The length guard keeps an empty WELCOME value from turning into the bare program
             ' folder path.
-            If InStr(connectionString, "\") = 0 And Len(connectionString) > 0 Then
-                connectionString = My.Application.Info.DirectoryPath + "\" + connectionString
+            If InStr(connectionString, IO.Path.DirectorySeparatorChar) = 0 And Len(connectionString) > 0 Then
+                connectionString = My.Application.Info.DirectoryPath + IO.Path.DirectorySeparatorChar + connectionString
             End If
 
 

@@ -63,8 +63,8 @@ Partial Public Class stamform
         Dim PathName As String
         ' A bare file name is looked up in the application folder, which is also what the
         ' stripping above turns a picture from that folder into.
-        If InStr(welcome1.Text, "\") = 0 Then
-            PathName = My.Application.Info.DirectoryPath & "\" & welcome1.Text
+        If InStr(welcome1.Text, IO.Path.DirectorySeparatorChar) = 0 Then
+            PathName = My.Application.Info.DirectoryPath & IO.Path.DirectorySeparatorChar & welcome1.Text
         Else
             PathName = welcome1.Text
         End If

@@ -122,13 +122,13 @@ Public Class urlform
     End Sub
 
     ''' <summary>
-    ''' Previews the typed or chosen file. A name without a backslash is looked up in the
-    ''' application folder.
+    ''' Previews the typed or chosen file. A name without a path separator (a backslash on
+    ''' Windows) is looked up in the application folder.
     ''' </summary>
     Private Sub eventurl_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles eventurl.TextChanged
         Dim tmpFile As String
-        If InStr(eventurl.Text, "\") = 0 Then
-            tmpFile = My.Application.Info.DirectoryPath & "\" & eventurl.Text
+        If InStr(eventurl.Text, IO.Path.DirectorySeparatorChar) = 0 Then
+            tmpFile = My.Application.Info.DirectoryPath & IO.Path.DirectorySeparatorChar & eventurl.Text
         Else
             tmpFile = eventurl.Text
         End If
@@ -340,15 +340,15 @@ errexit:
         pathname = eventurl.Text
         ' Same path rule as eventurl_TextChanged, so the viewer opens the file that the preview
         ' shows.
-        If InStr(pathname, "\") = 0 Then
-            pathname = My.Application.Info.DirectoryPath & "\" & pathname
+        If InStr(pathname, IO.Path.DirectorySeparatorChar) = 0 Then
+            pathname = My.Application.Info.DirectoryPath & IO.Path.DirectorySeparatorChar & pathname
         Else
             pathname = eventurl.Text
         End If
 
         MyFile = pathname
-        If InStr(MyFile, "\") = 0 Then
-            MyFile = My.Application.Info.DirectoryPath & "\" & MyFile
+        If InStr(MyFile, IO.Path.DirectorySeparatorChar) = 0 Then
+            MyFile = My.Application.Info.DirectoryPath & IO.Path.DirectorySeparatorChar & MyFile
         Else
             MyFile = MyFile
         End If

@@ -83,6 +83,15 @@ Public Class EventTests
     End Sub
 
     <Test>
+    Public Sub EditModeShowsTheEventsPictureInTheFirstPreview()
+        WritePicture(IO.Path.Combine(Folder, "preview.jpg"), 48, 36)
+        Dim vehicle As stamform = OpenVehicle(Stam & EventXml("LOG", "01-03-2020", "39000", "Bought it", "100", "<URLPATH1>preview.jpg</URLPATH1>"))
+        ClickRow(vehicle, vehicle.DataGridView_log, 0)
+        Dim screen As EventForm = OpenEvent(vehicle, "ToolStripMenuItem1_Click")
+        Assert.AreEqual(New Drawing.Size(48, 36), screen.PictureBox1.Image.Size)
+    End Sub
+
+    <Test>
     Public Sub FuellingSuggestsTheHighestStartMileageAndShowsTheConsumption()
         Dim vehicle As stamform = OpenVehicle(Stam & EventXml("FUELLING", "15-07-2021", "43000", "Tank", "300", "<QUANTITY>30</QUANTITY><MILAGE_START>42700</MILAGE_START>") &
                                               EventXml("FUELLING", "01-08-2021", "?", "Tank", "280"))

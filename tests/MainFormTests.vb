@@ -51,6 +51,24 @@ Public Class MainFormClickTests
     End Sub
 
     <Test>
+    Public Sub StartShowsTheSetupsPictureGivenByANameInTheProgramFolder()
+        WritePicture(IO.Path.Combine(Folder, "start.jpg"), 40, 30)
+        Dim main As MainForm = StartMain(welcome:="start.jpg")
+        Assert.AreEqual(New Drawing.Size(40, 30), main.PictureBox1.Image.Size)
+    End Sub
+
+    <Test>
+    Public Sub AClickShowsAVehiclesPictureGivenByAFullPathOutsideTheProgramFolder()
+        Dim picture As String = IO.Path.Combine(IO.Path.GetTempPath(), "mga-click.jpg")
+        WritePicture(picture, 32, 24)
+        WriteFile("MGA.xml", "<ROOT><EVENT EVENTID=""STAM""><EVENTTYPE STAMP=""STAM"" /><WELCOME>" & picture & "</WELCOME></EVENT></ROOT>")
+        Dim main As MainForm = StartMain()
+        main.File1.SelectedItem = "MGA.xml"
+        Raise(main, "File1_Click")
+        Assert.AreEqual(New Drawing.Size(32, 24), main.PictureBox1.Image.Size)
+    End Sub
+
+    <Test>
     Public Sub AClickOnAFileThatIsNotAVehicleSaysUnknownVehicle()
         WriteFile("NOTES.xml", "shopping list")
         Dim main As MainForm = StartMain()

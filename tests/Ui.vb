@@ -65,6 +65,15 @@ Public Module Ui
         Return IO.File.ReadAllText(IO.Path.Combine(Folder, name))
     End Function
 
+    ''' <summary>
+    ''' Writes a JPEG picture of the given size.
+    ''' </summary>
+    Public Sub WritePicture(ByVal path As String, ByVal width As Integer, ByVal height As Integer)
+        Using picture As New Drawing.Bitmap(width, height)
+            picture.Save(path, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+    End Sub
+
     Public Function Exists(ByVal name As String) As Boolean
         Return IO.File.Exists(IO.Path.Combine(Folder, name))
     End Function
@@ -93,9 +102,9 @@ Public Module Ui
     ''' <summary>
     ''' Starts the program with setup.xxml as the setup window writes it, with the trial key.
     ''' </summary>
-    Public Function StartMain(Optional ByVal language As String = "English") As MainForm
+    Public Function StartMain(Optional ByVal language As String = "English", Optional ByVal welcome As String = "") As MainForm
         WriteFile("setup.xxml", "<ROOT><EVENT EVENTID=""STAM""><EVENTTYPE STAMP=""STAM"" /><LANGUAGE>" & language &
-                  "</LANGUAGE><LICENSENAME>Test Owner</LICENSENAME><LICENSEKEY>DEMO</LICENSEKEY><WELCOME></WELCOME></EVENT></ROOT>")
+                  "</LANGUAGE><LICENSENAME>Test Owner</LICENSENAME><LICENSEKEY>DEMO</LICENSEKEY><WELCOME>" & welcome & "</WELCOME></EVENT></ROOT>")
         Return Open(ClassicVehicleLogGUI.My.Forms.MainForm)
     End Function
 
