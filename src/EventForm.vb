@@ -16,6 +16,11 @@ Public Class EventForm
     ''' what the key is rebuilt from.
     ''' </summary>
     Dim my_event_km As String
+    ''' <summary>
+    ''' Type of the event last created here. EventForm_Load resets MY_Choice to "?" after saving,
+    ''' so this copy is what the key is rebuilt from.
+    ''' </summary>
+    Dim my_event_type As String
 
     ''' <summary>
     ''' Selects the option matching MY_Choice. Event_Translate with "FRAXML" has to return one of
@@ -669,8 +674,10 @@ Public Class EventForm
                 If Error_Flag = "Y" Then Exit Sub
                 command2.Visible = False
                 ' eventdate2 still holds the date that check_event_input formatted during
-                ' command2_Click. my_event_km holds the mileage saved there, because eventkm has
-                ' been cleared by then.
+                ' command2_Click. my_event_km and my_event_type hold the mileage and the type saved
+                ' there, because eventkm has been cleared by then and the type is the checked
+                ' option's, not the grid row's.
+                MY_Choice_Save = my_event_type
                 my_event_key = MY_Choice_Save & "-" & eventdate2 & " " & my_event_km
             End If
             ' 7 is vbNo, and a No leaves without opening the picture screen.
@@ -719,6 +726,8 @@ Public Class EventForm
                 command2_Click(command2, New System.EventArgs())
                 If Error_Flag = "Y" Then Exit Sub
                 command2.Visible = False
+                MY_Choice_Save = my_event_type
+                save_key = MY_Choice_Save & "-" & eventdate2 & " " & my_event_km
                 my_event_key = MY_Choice_Save & "-" & eventdate2 & " " & my_event_km
             End If
             If antwoord = 7 Then Exit Sub
@@ -1331,6 +1340,7 @@ Public Class EventForm
                                         ' and command6_click can rebuild the key of the event just
                                         ' created.
                                         my_event_km = eventkm.Text
+                                        my_event_type = MY_Choice
                                         ' skriv databasen til på disk og adviser brugeren
                                         xmldoc.save(XMLOUTPATH)
                                         ' beregn km per liter

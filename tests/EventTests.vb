@@ -91,6 +91,40 @@ Public Class EventTests
         Assert.AreEqual(New Drawing.Size(48, 36), screen.PictureBox1.Image.Size)
     End Sub
 
+    ''' <summary>
+    ''' A new REPAIR from the Log grid's create mode, created first by a detail-line or picture button.
+    ''' </summary>
+    Private Sub CreateRepairFirst(ByVal screen As EventForm, ByVal handler As String)
+        screen.rep_option.Checked = True
+        Fill(screen, New Date(2021, 6, 1), "12500", "New clutch", "3000")
+        Answers.Enqueue(DialogResult.Yes)
+        Raise(screen, handler)
+    End Sub
+
+    <Test>
+    Public Sub ADetailLineOfAnEventCreatedFirstIsStoredUnderItsType()
+        CreateRepairFirst(CreateLog(OpenVehicle(Events)), "command6_click")
+        Dim details As DetailForm = Application.OpenForms.OfType(Of DetailForm).Single()
+        details.det_text.Text = "Clutch plate"
+        details.det_antal.Text = "1"
+        details.det_pris.Text = "1500"
+        Raise(details, "Button1_Click")
+        Assert.AreEqual("Detail-line has been added", Messages.Last())
+        StringAssert.Contains(EventXml("REPAIR", "01-06-2021", "12500", "New clutch", "3000", "<QUANTITY></QUANTITY><MILAGE_START></MILAGE_START><DETAIL_LINES><DETAIL_TEXT_1>Clutch plate</DETAIL_TEXT_1>" &
+                              "<DETAIL_PARTNMB_1></DETAIL_PARTNMB_1><DETAIL_SUPP_1></DETAIL_SUPP_1><DETAIL_NMB_1>1</DETAIL_NMB_1><DETAIL_PRICE_1>1500</DETAIL_PRICE_1></DETAIL_LINES>"), ReadFile("MGA.xml"))
+        Assert.AreEqual({"Clutch plate   ¤1"}, details.list2.Items)
+    End Sub
+
+    <Test>
+    Public Sub APictureOfAnEventCreatedFirstIsStoredUnderItsType()
+        CreateRepairFirst(CreateLog(OpenVehicle(Events)), "command8_Click")
+        Dim pictures As urlform = Application.OpenForms.OfType(Of urlform).Single()
+        pictures.eventurl.Text = "car.jpg"
+        Raise(pictures, "command5_Click")
+        Assert.AreEqual("Picture is added to event !", Messages.Last())
+        StringAssert.Contains(EventXml("REPAIR", "01-06-2021", "12500", "New clutch", "3000", "<QUANTITY></QUANTITY><MILAGE_START></MILAGE_START><URLPATH1>car.jpg</URLPATH1>"), ReadFile("MGA.xml"))
+    End Sub
+
     <Test>
     Public Sub FuellingSuggestsTheHighestStartMileageAndShowsTheConsumption()
         Dim vehicle As stamform = OpenVehicle(Stam & EventXml("FUELLING", "15-07-2021", "43000", "Tank", "300", "<QUANTITY>30</QUANTITY><MILAGE_START>42700</MILAGE_START>") &
