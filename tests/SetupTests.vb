@@ -70,4 +70,26 @@ Public Class SetupTests
         StringAssert.StartsWith("ClassicVehicleLog", ReadFile("helpdok_En.txt"))
         StringAssert.StartsWith("KlassikerLog", ReadFile("helpdok_Da.txt"))
     End Sub
+
+    <Test>
+    Public Sub TheFutureShowsItsTwoMessagesInTheLanguageOfTheSetup()
+        Dim main As MainForm = StartMain()
+        Raise(main, "FutureToolStripMenuItem_Click")
+        MY_Language = "Dansk"
+        Raise(main, "FutureToolStripMenuItem_Click")
+        Assert.AreEqual({"Currently I am considering to make :" & Chr(13) & "- Print functionality" & Chr(13) & "- Better help-functionality" & Chr(13) & "- Any input is gladly received",
+                         "Search facilities will be coded very soon",
+                         "Det overvejes pt at lave :" & Chr(13) & "- Print mulighed" & Chr(13) & "- Bedre hjælpe-funktion" & Chr(13) & "- Ethvert ønske modtages gerne og overvejes",
+                         "Søgemuligheder komme snarest"}, Messages)
+    End Sub
+
+    <Test>
+    Public Sub SystemRequirementsShowsItsMessageInTheLanguageOfTheSetup()
+        Dim main As MainForm = StartMain()
+        Raise(main, "demandsToolStripMenuItem_Click")
+        MY_Language = "Dansk"
+        Raise(main, "demandsToolStripMenuItem_Click")
+        Assert.AreEqual({"This system does not require many resources : " & Chr(13) & "Windows XP (it might work with older versions ??)" & Chr(13) & "Screen-resolution at least 1024*768",
+                         "Systemet kræver ikke særlig mange resourcer : " & Chr(13) & "Windows XP (virker måske også på lavere versioner ??)" & Chr(13) & "Skærmopløsning mindst 1024*768"}, Messages)
+    End Sub
 End Class
