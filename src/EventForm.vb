@@ -2,8 +2,8 @@
 ''' Event editor. Which of the modes "E", "O" or "S" it opens in is taken from event_panel_control
 ''' in EventForm_Shown. Every stored event is found by a key built from the fields as type &amp; "-"
 ''' &amp; date &amp; " " &amp; mileage. For example, a type T on 05-06-2010 at 12345 gives
-''' "T-05-06-2010 12345". That key is rebuilt from the current field values on every create, update,
-''' delete and detail lookup.
+''' "T-05-06-2010 12345". That key is rebuilt from the current field values on every create, update
+''' and delete.
 ''' </summary>
 Public Class EventForm
     ''' <summary>
@@ -139,7 +139,7 @@ Public Class EventForm
         While wcnt < max_urls
             result = searchnodes("/ROOT/EVENT", "EVENT", "EVENTTYPE", "EVENTID", my_event_key, "STAMP", MY_Choice, _
             "URLPATH" & wcnt, "F", "")
-            If result <> "??" And result <> "" Then
+            If result <> "??" And LTrim(RTrim(result)) <> "" Then
                 XB = XB + 1
                 url_tab(XB, 1) = result
                 ' Column 2 keeps the original URLPATH slot number, because the row numbers no
@@ -170,11 +170,9 @@ Public Class EventForm
 
         antal_det.Text = 0
         While resultx <> "?"
-            ' The detail key uses the date picker and eventkm, so it only matches once both have
-            ' been filled from the stored event above. This step must therefore stay after the
-            ' date and mileage reads.
-            resultx = FindDetail("/ROOT/EVENT", MY_Choice, "?", MY_Choice & "-" & eventdate.Value.ToString("dd-MM-yyyy") _
-            & " " & eventkm.Text, "", resultx, readsw)
+            ' The detail lines are keyed on the stored key the event was read with, which for
+            ' dateless types holds "01-01-0001" and "?" rather than the picker's date.
+            resultx = FindDetail("/ROOT/EVENT", MY_Choice, "?", my_event_key, "", resultx, readsw)
             readsw = "N"
             If resultx <> "?" Then antal_det.Text = resultx
         End While
@@ -375,9 +373,10 @@ Public Class EventForm
     Private Sub EventForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' initialisate URL-table
-        wcnt = 1
-        ' Rows 1 to 500 are cleared so paths from a previously shown event do not appear in the
-        ' previews or the viewer.
+        wcnt = 0
+        ' Rows 0 to 500 are cleared so paths from a previously shown event do not appear in the
+        ' previews or the viewer. The scroll bar stands at row 0 for an event with no pictures,
+        ' and the picture screen fills its list from row 0.
         While wcnt <= 500
             url_tab(wcnt, 1) = ""
             url_tab(wcnt, 2) = ""
@@ -712,9 +711,9 @@ Public Class EventForm
         ' Formatted here because check_event_input may not have run yet when this button is used
         ' on an existing event.
         eventdate2 = eventdate.Value.ToString("dd-MM-yyyy")
-        ' Built before the create step below, because command2_Click clears eventkm and the date
-        ' picker.
-        save_key = MY_Choice & "-" & eventdate2 & " " & eventkm.Text
+        ' An existing event's lines are keyed on the stored key the form was opened with, which for
+        ' to-do events holds "01-01-0001" and "?". A new event's key is rebuilt below once created.
+        save_key = my_event_key
 
         If command2.Visible = True Then
             If Mid(MY_Language, 1, 2) = "Da" Then
@@ -1179,13 +1178,13 @@ Public Class EventForm
                 ' beregn km per liter
 
 
-                If Val(km_start.Text) > 0 Then
-                    ' Shown only when a start mileage above 0 was given, using the same formula as
-                    ' fill_screen but without the miles factor.
+                If Val(km_start.Text) > 0 And Val(antal_litre.Text) > 0 Then
+                    ' Shown only when a start mileage and litres above 0 were given, using the same
+                    ' formula as fill_screen but without the miles factor.
                     If Mid(MY_Language, 1, 2) = "Da" Then
-                        MsgBox("KM per liter :" & Format((CDbl(eventkm.Text) - CDbl(km_start.Text)) / CDbl(antal_litre.Text), "##0.00"))
+                        MsgBox("KM per liter :" & Format((Val(eventkm.Text) - Val(km_start.Text)) / Val(antal_litre.Text), "##0.00"))
                     Else
-                        MsgBox("Distance per litre/gallon :" & Format((CDbl(eventkm.Text) - CDbl(km_start.Text)) / CDbl(antal_litre.Text), "##0.00"))
+                        MsgBox("Distance per litre/gallon :" & Format((Val(eventkm.Text) - Val(km_start.Text)) / Val(antal_litre.Text), "##0.00"))
                     End If
                 End If
                 If Mid(MY_Language, 1, 2) = "Da" Then
@@ -1217,8 +1216,8 @@ Public Class EventForm
 
     ''' <summary>
     ''' Create. Error_Flag is set to "Y" when the text, the type or the field validation is
-    ''' rejected, or when the licence check refuses. command8 and command6 read it after calling
-    ''' this handler.
+    ''' rejected, when the licence check refuses, or when the event exists. command8 and command6
+    ''' read it after calling this handler.
     ''' </summary>
     Private Sub command2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles command2.Click
 
@@ -1307,6 +1306,7 @@ Public Class EventForm
                                     Else
                                         MsgBox("There is already an event of the same type at the same date and mileage")
                                     End If
+                                    Error_Flag = "Y"
 
                                 Else
                                     ' NU oprettes begivenheden
@@ -1344,11 +1344,11 @@ Public Class EventForm
                                         ' skriv databasen til på disk og adviser brugeren
                                         xmldoc.save(XMLOUTPATH)
                                         ' beregn km per liter
-                                        If Val(km_start.Text) > 0 Then
+                                        If Val(km_start.Text) > 0 And Val(antal_litre.Text) > 0 Then
                                             If Mid(MY_Language, 1, 2) = "Da" Then
-                                                MsgBox("KM per liter :" & Format((CDbl(eventkm.Text) - CDbl(km_start.Text)) / CDbl(antal_litre.Text), "##0.00"))
+                                                MsgBox("KM per liter :" & Format((Val(eventkm.Text) - Val(km_start.Text)) / Val(antal_litre.Text), "##0.00"))
                                             Else
-                                                MsgBox("Distance per litre/gallon :" & Format((CDbl(eventkm.Text) - CDbl(km_start.Text)) / CDbl(antal_litre.Text), "##0.00"))
+                                                MsgBox("Distance per litre/gallon :" & Format((Val(eventkm.Text) - Val(km_start.Text)) / Val(antal_litre.Text), "##0.00"))
                                             End If
                                         End If
 
@@ -1637,10 +1637,13 @@ Public Class EventForm
 
         ' Show pictures
 
+        ' All three boxes are emptied first, and their pictures released, so a slot with no picture
+        ' does not keep the image from a previous position.
+        If Not PictureBox1.Image Is Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = Nothing
-        ' All three boxes are emptied first, so a slot with no picture does not keep the image
-        ' from a previous position.
+        If Not PictureBox2.Image Is Nothing Then PictureBox2.Image.Dispose()
         PictureBox2.Image = Nothing
+        If Not PictureBox3.Image Is Nothing Then PictureBox3.Image.Dispose()
         PictureBox3.Image = Nothing
 
         wcnt = VScrollBar1.Value

@@ -163,8 +163,9 @@ Module Module1
 
                         xnode = nodelist.nextNode()
                         ' Once a matching EVENTTYPE is seen, every later DETAIL_LINES in the same
-                        ' event is scanned, including those that follow other EVENTTYPE elements.
+                        ' event is scanned, up to the next EVENTTYPE.
                         If xnode.nodeName = "EVENTTYPE" Or found_sw = "Y" Then
+                            If found_sw = "Y" And xnode.nodeName = "EVENTTYPE" Then found_sw = "X"
 
                             If found_sw = "N" Then
                                 If xnode.nodeName = "EVENTTYPE" And xnode.getAttribute("STAMP") = NewAttrib Then
@@ -204,6 +205,8 @@ Module Module1
                                                     ElseIf opret_ret_dis = "U" Then
                                                         xynode.text = New_value
                                                         ccccNode.replaceChild(xnode, xnode)
+                                                        FindDetail = New_value
+                                                        foundn_sw = "Y"
                                                     ElseIf opret_ret_dis = "D" Then
                                                         root = xmldoc.documentElement
                                                         ' Jumping out right after removeChild means no index
@@ -231,8 +234,8 @@ Module Module1
             End If
             objxmldomnode = objnodelist.nextNode()
         Loop
-        ' U never sets foundn_sw, so it returns "?" even after an update. F, N, S and D jump past
-        ' this line to keep their result.
+        ' U returns the new value once it has updated the line. F, N, S and D jump past this line
+        ' to keep their result.
         If found_sw = "N" Or foundn_sw = "N" Then
             FindDetail = "?" 'IKKE FUNDET
         End If
@@ -366,7 +369,8 @@ xxx:
 
         ' This sets the text of every child named Newnode in every event with this id. If the last
         ' matching event has none, a Newnode child is appended to it. With no matching event,
-        ' found_sw and ccccNode keep the values earlier calls left.
+        ' nothing is added.
+        found_sw = "X"
         objnodelist = xmldoc.selectNodes(Node_level)
         objxmldomnode = objnodelist.nextNode()
         Do While Not (objxmldomnode Is Nothing)
@@ -462,7 +466,7 @@ ByVal Newnode As String, ByVal NewAttrib As String, ByVal Attrib_value As String
 
         ' Returns the suffix after the second underscore of the last qualifying child name, taken
         ' in document order rather than by size. Children of the matching EVENTTYPE and of every
-        ' node after it qualify. found_sw is never reset, so later events with this id count too.
+        ' node after it qualify, up to the next EVENTTYPE, so other events with this id do not count.
         ' "APPEND" means no STAMP matched, and a match with no suffixed names returns Nothing.
         found_sw = "N"
         objnodelist = xmldoc.selectNodes(Node_level)
@@ -488,6 +492,7 @@ ByVal Newnode As String, ByVal NewAttrib As String, ByVal Attrib_value As String
                             Next
                         End If
                         If xnode.nodeName = "EVENTTYPE" Then
+                            If found_sw = "Y" Then found_sw = "X"
                             If xnode.getAttribute("STAMP") = NewAttrib Then
                                 found_sw = "Y"
                                 nodelistx = xnode.childNodes
@@ -793,6 +798,7 @@ nextobjxmldomnodess:
 
                 root = xmldoc.documentElement
                 root.insertBefore(cnode, ccnnnode)
+                searchnodes = "ADDERET"
 
             End If
         End If
@@ -800,8 +806,7 @@ nextobjxmldomnodess:
             searchnodes = "?"
         End If
         ' These checks run last, so with an empty subnode they replace DELETED, ADDERET or ? with
-        ' FOUND or NOTFOUND. The insert-before path sets no result of its own, so with a non-empty
-        ' subnode it returns Nothing.
+        ' FOUND or NOTFOUND.
         If found_sw = "Y" And subnode = "" Then
             searchnodes = "FOUND"
         End If

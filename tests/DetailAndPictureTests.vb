@@ -88,6 +88,20 @@ Public Class DetailAndPictureTests
     End Sub
 
     <Test>
+    Public Sub AToDoEventsLinesAreCountedListedAndAddedUnderItsKey()
+        Dim vehicle As stamform = OpenVehicle(Stam & EventXml("MISSING_TO_DO", "01-01-0001", "?", "Find hubcaps", "", Pads))
+        ClickRow(vehicle, vehicle.DataGridView_mangler, 0)
+        Dim screen As EventForm = OpenEvent(vehicle, "ToolStripMenuItem1_Click")
+        Assert.AreEqual("1", screen.antal_det.Text)
+        Raise(screen, "command6_click")
+        Dim details As DetailForm = Application.OpenForms.OfType(Of DetailForm).Single()
+        Assert.AreEqual({"Pads   ¤1"}, details.list2.Items)
+        Fill(details, "Spare wheel", "1", "45")
+        Raise(details, "Button1_Click")
+        StringAssert.Contains("<DETAIL_PRICE_1>120</DETAIL_PRICE_1><DETAIL_TEXT_2>Spare wheel</DETAIL_TEXT_2>", ReadFile("MGA.xml"))
+    End Sub
+
+    <Test>
     Public Sub AddStoresThePictureInTheFirstFreeSlotAndListsIt()
         Dim pictures As urlform = OpenPictures()
         Assert.AreEqual({"car.jpg"}, pictures.list2.Items)

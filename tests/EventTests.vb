@@ -48,10 +48,17 @@ Public Class EventTests
         Raise(screen, "command2_Click")
         Fill(screen, New Date(2021, 1, 10), "0", "Oil", "12")
         Raise(screen, "command2_Click")
+        ' A duplicate created first for its pictures opens no picture screen.
+        Fill(screen, New Date(2020, 3, 1), "39000", "Again", "100")
+        Answers.Enqueue(DialogResult.Yes)
+        Raise(screen, "command8_Click")
 
         Assert.AreEqual({"There is already an event of the same type at the same date and mileage", "Text can not be blank",
                          "Error in price. Must be a whole number. No decimals or thousand-separator",
-                         "Error in mileage (0). Must be a whole number. No decimals or thousand-separators. If the milage is unknown, you can use the value ?"}, Messages)
+                         "Error in mileage (0). Must be a whole number. No decimals or thousand-separators. If the milage is unknown, you can use the value ?",
+                         "To go to the screen for handling pictures, this new event has to be created firstly. It this ok ?",
+                         "There is already an event of the same type at the same date and mileage"}, Messages)
+        Assert.IsEmpty(Application.OpenForms.OfType(Of urlform))
         Assert.AreEqual("<ROOT>" & Events & "</ROOT>", ReadFile("MGA.xml"))
     End Sub
 
@@ -85,10 +92,18 @@ Public Class EventTests
     <Test>
     Public Sub EditModeShowsTheEventsPictureInTheFirstPreview()
         WritePicture(IO.Path.Combine(Folder, "preview.jpg"), 48, 36)
-        Dim vehicle As stamform = OpenVehicle(Stam & EventXml("LOG", "01-03-2020", "39000", "Bought it", "100", "<URLPATH1>preview.jpg</URLPATH1>"))
+        Dim vehicle As stamform = OpenVehicle(Stam & EventXml("LOG", "01-03-2020", "39000", "Bought it", "100", "<URLPATH1>preview.jpg</URLPATH1>") &
+                                              EventXml("REPAIR", "01-06-2021", "42000", "Brakes", "250"))
         ClickRow(vehicle, vehicle.DataGridView_log, 0)
         Dim screen As EventForm = OpenEvent(vehicle, "ToolStripMenuItem1_Click")
         Assert.AreEqual(New Drawing.Size(48, 36), screen.PictureBox1.Image.Size)
+        screen.Close()
+
+        ' After the log's picture screen, an event without pictures shows none.
+        Raise(vehicle, "BilederRilBegivenhedToolStripMenuItem_Click")
+        Application.OpenForms.OfType(Of urlform).Single().Close()
+        ClickRow(vehicle, vehicle.DataGridView_rep, 0)
+        Assert.IsNull(OpenEvent(vehicle, "ToolStripMenuItem1_Click").PictureBox1.Image)
     End Sub
 
     ''' <summary>
@@ -126,18 +141,23 @@ Public Class EventTests
     End Sub
 
     <Test>
-    Public Sub FuellingSuggestsTheHighestStartMileageAndShowsTheConsumption()
+    Public Sub FuellingShowsTheConsumptionSuggestsTheStartMileageAndSavesWithoutLitres()
         Dim vehicle As stamform = OpenVehicle(Stam & EventXml("FUELLING", "15-07-2021", "43000", "Tank", "300", "<QUANTITY>30</QUANTITY><MILAGE_START>42700</MILAGE_START>") &
                                               EventXml("FUELLING", "01-08-2021", "?", "Tank", "280"))
         ClickRow(vehicle, vehicle.DataGridView_tankning, 0)
         Dim screen As EventForm = OpenEvent(vehicle, "ToolStripMenuItem1_Click")
         Assert.AreEqual((10).ToString("0.00"), screen.km_per_liter.Text)
-        screen.Close()
+        screen.antal_litre.Text = ""
+        Raise(screen, "command3_Click")
 
         screen = OpenEvent(vehicle, "ToolStripMenuItem2_Click_1")
         Assert.IsTrue(screen.tankning_option.Checked)
         Raise(screen, "antal_litre_GotFocus")
         Assert.AreEqual("43000", screen.km_start.Text)
+        Fill(screen, New Date(2021, 9, 1), "43400", "Top up", "50")
+        Raise(screen, "command2_Click")
+        Assert.AreEqual({"Event has been updated !", "Event has been added !"}, Messages)
+        StringAssert.Contains("<TEXT>Top up</TEXT><PRICE>50</PRICE><QUANTITY></QUANTITY><MILAGE_START>43000</MILAGE_START>", ReadFile("MGA.xml"))
     End Sub
 
     <Test>

@@ -46,6 +46,9 @@ Public Class Module1Tests
         Assert.AreEqual("?", FindNodeText("/ROOT/EVENT", "?", "MILAGE", "?"))
         Assert.AreEqual("MG A", FindNodeText("/ROOT/EVENT", "STAM", "MARK_MODEL", "?"))
         Assert.IsNull(FindNodeText("/ROOT/EVENT", "STAM", "REGNO", "?"))
+        ' The newest date wins wherever it stands.
+        InsertNewSub("/ROOT/EVENT", "SEASON_END", "DATE", "", "", "01-10-2020")
+        Assert.AreEqual("15-07-2021", FindNodeText("/ROOT/EVENT", "?", "DATE", "MAX"))
     End Sub
 
     <Test>
@@ -106,10 +109,18 @@ Public Class Module1Tests
         InsertNewSub("/ROOT/EVENT", "STAM", "MARK_MODEL", "", "", "MG B")
         InsertNewSub("/ROOT/EVENT", "STAM", "REGNO", "", "", "AB 12 345")
         StringAssert.Contains("<MARK_MODEL>MG B</MARK_MODEL><REGNO>AB 12 345</REGNO></EVENT>", Saved())
+        ' After a lookup that found nothing, a field of an event that is not there goes nowhere.
+        Assert.AreEqual("NOTFOUND", searchnodes("/ROOT/EVENT", "EVENT", "EVENTTYPE", "EVENTID", "MOT-01-01-2022 50000", "STAMP", "MOT", "", "F", ""))
+        InsertNewSub("/ROOT/EVENT", "MOT", "REGNO", "", "", "CD 98 765")
+        StringAssert.DoesNotContain("CD 98 765", Saved())
     End Sub
 
     <Test>
     Public Sub InsertNewSubxAndFindFreeDetailAddDetailLinesToTheStampedEvent()
+        ' A later repair's lines do not count.
+        searchnodes("/ROOT/EVENT", "EVENT", "EVENTTYPE", "EVENTID", "REPAIR-01-09-2021 43000", "STAMP", "REPAIR", "", "I", "")
+        searchnodes("/ROOT/EVENT", "EVENT", "EVENTTYPE", "EVENTID", "REPAIR-01-09-2021 43000", "STAMP", "REPAIR", "DETAIL_LINES", "U", "")
+        InsertNewSubx("/ROOT/EVENT", "REPAIR", "DETAIL_TEXT_1", "REPAIR-01-09-2021 43000", "", "Bulb")
         Assert.AreEqual("2", FindFreeDetail("/ROOT/EVENT", "REPAIR", "?", "REPAIR-01-06-2021 42000", "", ""))
         Assert.AreEqual("APPEND", FindFreeDetail("/ROOT/EVENT", "REPAIR", "?", "REPAIR-01-06-2021 1", "", ""))
         Assert.AreEqual("APPEND", InsertNewSubx("/ROOT/EVENT", "REPAIR", "DETAIL_TEXT_3", "REPAIR-01-06-2021 42000", "", "Hose"))
