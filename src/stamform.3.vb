@@ -314,6 +314,11 @@ Partial Public Class stamform
             objxmldomnode = objnodelist.nextNode()
             Do Until objxmldomnode Is Nothing
                 If objxmldomnode.getAttribute("EVENTID") <> "STAM" Then
+                    ' Cleared for each event, so one without a stamp, price or text takes nothing
+                    ' from the event before it.
+                    worker = ""
+                    xxpris = ""
+                    xxtekst = ""
                     If objxmldomnode.hasChildNodes Then ' skipped attribs
                         nodelist = objxmldomnode.childNodes ' get a nodetype nodelist (may not contain ATTRIBS)
                         ' childNodes can also hold text or comment nodes. Their names never match

@@ -69,14 +69,18 @@ Partial Public Class stamform
             PathName = welcome1.Text
         End If
 
+        ' From here on a path that Dir$ refuses only refreshes the box and keeps the previous
+        ' picture.
+        On Error GoTo err_handling
         ' Dir$ returns "" when no normal file matches. The else branch then disposes the shown
         ' picture, so an unknown name clears the box.
         MyFile = Dir$(PathName, FileAttribute.Normal)
-        ' From here on a failed load, such as a file that is not an image, only refreshes the box
-        ' and keeps the previous picture.
-        On Error GoTo err_handling
 
         If MyFile <> "" Then
+            ' The shown picture is released first, so one that fails to load, such as a file that
+            ' is not an image, leaves the box blank.
+            If (PictureBox1.Image IsNot Nothing) Then PictureBox1.Image.Dispose()
+            PictureBox1.Image = Nothing
             PictureBox1.Image = System.Drawing.Image.FromFile(PathName)
         Else
             If Not PictureBox1.Image Is Nothing Then
@@ -97,7 +101,7 @@ err_handling:
             OpenFileDialog1.Filter = "pictures|*.gif;*.jpg;*.bmp;*.tif" & "|All files|*.*"
         End If
 
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         ' Assigning Text raises welcome1.TextChanged, which shortens the path and loads the
         ' picture.
         welcome1.Text = OpenFileDialog1.FileName
@@ -114,7 +118,7 @@ err_handling:
             Else
                 MsgBox("You have to identify the task in 'what should be done' if you fill in service intervals !")
             End If
-            TabPage6.Show()
+            TabControl1.SelectedTab = TabPage6
             TabPage6.Focus()
             alertwhat1.Focus()
             error_flag = "Y"
@@ -124,7 +128,7 @@ err_handling:
             Else
                 MsgBox("You have to identify the task in 'what should be done' if you fill in service intervals !")
             End If
-            TabPage6.Show()
+            TabControl1.SelectedTab = TabPage6
             TabPage6.Focus()
             alertwhat2.Focus()
             error_flag = "Y"
@@ -134,7 +138,7 @@ err_handling:
             Else
                 MsgBox("You have to fill in, if it is in Miles (M) or KM (K) ")
             End If
-            TabPage1.Show()
+            TabControl1.SelectedTab = TabPage1
             TabPage1.Focus()
             RadioButton1.Focus()
             error_flag = "Y"
@@ -144,8 +148,8 @@ err_handling:
             xmldoc = New MSXML2.DOMDocument()
             ' External entities and DTDs are not resolved when the vehicle file is loaded.
             xmldoc.resolveExternals = False
-            ' If the file cannot be loaded, nothing is written, no message is shown and
-            ' key_pressed keeps its value.
+            ' If the file cannot be loaded, nothing is written, key_pressed keeps its value and
+            ' the form stays open.
             If xmldoc.load(XMLOUTPATH) Then
 
                 InsertNewSub("/ROOT/EVENT", "STAM", "LICENSEOWNER", "", "", MY_licensename)
@@ -205,6 +209,13 @@ err_handling:
                 ' Cleared only after a successful save, so the form counts as unchanged only when
                 ' the file holds the edits.
                 key_pressed = "N"
+            Else
+                If Mid(MY_Language, 1, 2) = "Da" Then
+                    MsgBox("Ukendt fil")
+                Else
+                    MsgBox("Unknown file")
+                End If
+                error_flag = "Y"
             End If
 
         End If
@@ -273,6 +284,7 @@ err_handling:
     End Sub
 
     Private Sub DataGridView_log_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView_log.CellClick
+        If DataGridView_log.CurrentRow Is Nothing Then Exit Sub
         ' Made visible on every click because the defect grid may have hidden it.
         ToolStripMenuItem2.Visible = True
         ' Shown relative to the form at 350 px right of the grid. Rows are taken as 20 px high,
@@ -312,6 +324,7 @@ err_handling:
     End Sub
 
     Private Sub DataGridView_mangler_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView_mangler.CellClick
+        If DataGridView_mangler.CurrentRow Is Nothing Then Exit Sub
         ToolStripMenuItem2.Visible = True
         ContextMenuStrip1.Show(Me, TabControl2.Location.X + DataGridView_mangler.Location.X + 350, TabControl2.Location.Y + DataGridView_mangler.Location.Y + (DataGridView_mangler.CurrentRow.Index - DataGridView_mangler.FirstDisplayedScrollingRowIndex) * 20 + 80)
         ' Hidden after Show when is_there_mangler is 1, so the menu then opens without this item.
@@ -338,6 +351,7 @@ err_handling:
     End Sub
 
     Private Sub DataGridView_tankning_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView_tankning.CellClick
+        If DataGridView_tankning.CurrentRow Is Nothing Then Exit Sub
         ToolStripMenuItem2.Visible = True
         ContextMenuStrip1.Show(Me, TabControl2.Location.X + DataGridView_tankning.Location.X + 350, TabControl2.Location.Y + DataGridView_tankning.Location.Y + (DataGridView_tankning.CurrentRow.Index - DataGridView_tankning.FirstDisplayedScrollingRowIndex) * 20 + 80)
         MY_ChoiceX = tankning_lit_en
@@ -361,6 +375,7 @@ err_handling:
     End Sub
 
     Private Sub DataGridView_rep_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView_rep.CellClick
+        If DataGridView_rep.CurrentRow Is Nothing Then Exit Sub
         ToolStripMenuItem2.Visible = True
         ContextMenuStrip1.Show(Me, TabControl2.Location.X + DataGridView_rep.Location.X + 350, TabControl2.Location.Y + DataGridView_rep.Location.Y + (DataGridView_rep.CurrentRow.Index - DataGridView_rep.FirstDisplayedScrollingRowIndex) * 20 + 80)
         MY_ChoiceX = rep_lit_en

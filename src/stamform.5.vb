@@ -2,6 +2,7 @@ Partial Public Class stamform
     Inherits System.Windows.Forms.Form
 
     Private Sub DataGridView_all_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView_all.CellClick
+        If DataGridView_all.CurrentRow Is Nothing Then Exit Sub
         ' The menu item is shared by all grids. Each click shows it again because a contact or
         ' history click may have hidden it.
         ToolStripMenuItem2.Visible = True
@@ -36,6 +37,7 @@ Partial Public Class stamform
     ''' combined grid.
     ''' </summary>
     Private Sub DataGridView_season_start_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView_season_start.CellClick
+        If DataGridView_season_start.CurrentRow Is Nothing Then Exit Sub
         ' Show the shared item again in case a contact or history click hid it.
         ToolStripMenuItem2.Visible = True
         ContextMenuStrip1.Show(Me, TabControl2.Location.X + DataGridView_season_start.Location.X + 350, TabControl2.Location.Y + DataGridView_season_start.Location.Y + ((DataGridView_season_start.CurrentRow.Index - DataGridView_season_start.FirstDisplayedScrollingRowIndex) * 20) + 80)
@@ -51,6 +53,7 @@ Partial Public Class stamform
     ''' Same layout as the season-start grid: the key is built from cells 0 and 1.
     ''' </summary>
     Private Sub DataGridView_season_slut_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView_season_slut.CellClick
+        If DataGridView_season_slut.CurrentRow Is Nothing Then Exit Sub
         ToolStripMenuItem2.Visible = True
         ContextMenuStrip1.Show(Me, TabControl2.Location.X + DataGridView_season_slut.Location.X + 350, TabControl2.Location.Y + DataGridView_season_slut.Location.Y + ((DataGridView_season_slut.CurrentRow.Index - DataGridView_season_slut.FirstDisplayedScrollingRowIndex) * 20) + 80)
         MY_ChoiceX = season_slut_lit_en
@@ -65,6 +68,7 @@ Partial Public Class stamform
     ''' Same layout as the season grids: the key is built from cells 0 and 1.
     ''' </summary>
     Private Sub DataGridView_arrangement_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView_arrangement.CellClick
+        If DataGridView_arrangement.CurrentRow Is Nothing Then Exit Sub
         ToolStripMenuItem2.Visible = True
         ContextMenuStrip1.Show(Me, TabControl2.Location.X + DataGridView_arrangement.Location.X + 350, TabControl2.Location.Y + DataGridView_arrangement.Location.Y + ((DataGridView_arrangement.CurrentRow.Index - DataGridView_arrangement.FirstDisplayedScrollingRowIndex) * 20) + 80)
         MY_ChoiceX = arrangement_lit_en
@@ -76,6 +80,7 @@ Partial Public Class stamform
     End Sub
 
     Private Sub DataGridView_kontakt_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView_kontakt.CellClick
+        If DataGridView_kontakt.CurrentRow Is Nothing Then Exit Sub
         ToolStripMenuItem2.Visible = True
         ContextMenuStrip1.Show(Me, TabControl2.Location.X + DataGridView_kontakt.Location.X + 350, TabControl2.Location.Y + DataGridView_kontakt.Location.Y + ((DataGridView_kontakt.CurrentRow.Index - DataGridView_kontakt.FirstDisplayedScrollingRowIndex) * 20) + 80)
         ' The menu is already open at this point. Hiding the item now leaves only the menu's other
@@ -93,6 +98,7 @@ Partial Public Class stamform
     End Sub
 
     Private Sub DataGridView_syn_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView_syn.CellClick
+        If DataGridView_syn.CurrentRow Is Nothing Then Exit Sub
         ToolStripMenuItem2.Visible = True
         ContextMenuStrip1.Show(Me, TabControl2.Location.X + DataGridView_syn.Location.X + 350, TabControl2.Location.Y + DataGridView_syn.Location.Y + ((DataGridView_syn.CurrentRow.Index - DataGridView_syn.FirstDisplayedScrollingRowIndex) * 20) + 80)
         MY_ChoiceX = syn_lit_en
@@ -107,6 +113,7 @@ Partial Public Class stamform
     ''' Works like the contact grid: the item may be hidden and every row gives one fixed key.
     ''' </summary>
     Private Sub DataGridView_historie_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView_historie.CellClick
+        If DataGridView_historie.CurrentRow Is Nothing Then Exit Sub
         ToolStripMenuItem2.Visible = True
         ContextMenuStrip1.Show(Me, TabControl2.Location.X + DataGridView_historie.Location.X + 350, TabControl2.Location.Y + DataGridView_historie.Location.Y + ((DataGridView_historie.CurrentRow.Index - DataGridView_historie.FirstDisplayedScrollingRowIndex) * 20) + 80)
         ' When is_there_historie is 1, the picture menu item is hidden for history rows.

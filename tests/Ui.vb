@@ -6,7 +6,8 @@ Public Module Ui
     Public ReadOnly Folder As String = ClassicVehicleLogGUI.My.Application.Info.DirectoryPath
     ''' <summary>The texts of the message boxes shown since the test began.</summary>
     Public ReadOnly Messages As New List(Of String)
-    ''' <summary>Answers for the next Yes/No boxes; a box with none left is answered OK.</summary>
+    ''' <summary>Answers for the next Yes/No boxes; a box with none left is answered OK. A file
+    ''' dialog is cancelled.</summary>
     Public ReadOnly Answers As New Queue(Of DialogResult)
     Private WithEvents Watch As Timer
 
@@ -34,6 +35,9 @@ Public Module Ui
         For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name.Contains("MessageBox")).ToList()
             Messages.Add(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
             box.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
+        Next
+        For Each dialog As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "DialogForm").ToList()
+            dialog.DialogResult = DialogResult.Cancel
         Next
     End Sub
 

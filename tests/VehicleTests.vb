@@ -53,11 +53,15 @@ Public Class VehicleEditTests
         vehicle.kobdato.Value = New Date(2020, 6, 15)
         vehicle.alertwhat1.Text = "Oil change"
         vehicle.alertmonths1.Text = "12"
+        vehicle.welcome1.Text = "car.jpg"
+        ' A browse for a picture that is cancelled keeps the name.
+        Raise(vehicle, "Button2_Click")
         Raise(vehicle, "Button3_Click")
         Assert.AreEqual({"Basic information has been updated"}, Messages)
         Dim saved As String = ReadFile("MGA.xml")
         For Each field As String In {"<MARK_MODEL>MG B</MARK_MODEL><KM_OR_MILES>M</KM_OR_MILES>", "<REGNO>AB 12 345</REGNO>", "<DATE_BOUGTH>15-06-2020</DATE_BOUGTH>",
-                                     "<LICENSEOWNER>Test Owner</LICENSEOWNER>", "<ALERTWHAT1>Oil change</ALERTWHAT1><ALERTMONTHS1>12</ALERTMONTHS1>"}
+                                     "<LICENSEOWNER>Test Owner</LICENSEOWNER>", "<ALERTWHAT1>Oil change</ALERTWHAT1><ALERTMONTHS1>12</ALERTMONTHS1>",
+                                     "<WELCOME>car.jpg</WELCOME>"}
             StringAssert.Contains(field, saved)
         Next
     End Sub
