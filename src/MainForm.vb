@@ -87,12 +87,15 @@ Public Class MainForm
 
             MyFile = Dir$(picfile)
 
-            ' The handler stays in force for the rest of this Sub. A failing picture load jumps
-            ' past the language check and leaves wow as "Y".
+            ' The handler stays in force for the rest of this Sub. A failing picture load leaves
+            ' the box blank and goes on to the language check.
             On Error GoTo nopicfile
 
             If MyFile <> "" Then
-                ' Image.FromFile keeps the picture file open while the image is shown.
+                ' Image.FromFile keeps the picture file open while the image is shown, so the
+                ' picture shown before is released first.
+                If (PictureBox1.Image IsNot Nothing) Then PictureBox1.Image.Dispose()
+                PictureBox1.Image = Nothing
                 PictureBox1.Image = Image.FromFile(picfile)
 
             Else
@@ -102,6 +105,7 @@ Public Class MainForm
                     PictureBox1.Image = Nothing
                 End If
             End If
+nopicfile:
 
             If MyFile <> "" Then
 
@@ -120,8 +124,6 @@ Public Class MainForm
                 End If
 
             End If
-
-nopicfile:
 
         Else
             wow = "N"
@@ -286,7 +288,8 @@ nopicfile:
         ' Check if it already exists
         ReleaseObjects()
         odoc = New MSXML2.DOMDocument()
-        YESORNO = odoc.load(XMLOUTPATH)
+        ' A file that is there but does not load counts as existing too, so it is not overwritten.
+        YESORNO = odoc.load(XMLOUTPATH) Or Dir$(XMLOUTPATH) <> ""
 
 
         If YESORNO = True Then
@@ -428,6 +431,10 @@ nopicfile:
             On Error GoTo kohpicfile
 
             If MyFile <> "" Then
+                ' The picture shown before is released first, so one that fails to load leaves the
+                ' box blank.
+                If (PictureBox1.Image IsNot Nothing) Then PictureBox1.Image.Dispose()
+                PictureBox1.Image = Nothing
                 PictureBox1.Image = Image.FromFile(connectionString)
             Else
                 If (PictureBox1.Image IsNot Nothing) Then

@@ -67,7 +67,7 @@ Public Class setupform
         Else
             OpenFileDialog1.Filter = "pictures|*.gif;*.jpg;*.bmp;*.tif" & "|All files|*.*"
         End If
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         welcome1.Text = OpenFileDialog1.FileName
     End Sub
 

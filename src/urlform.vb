@@ -35,12 +35,13 @@ Public Class urlform
 
         ' "?" means no event is chosen, and the list stays empty.
         If my_event_key <> "?" Then
-            ' Reads URLPATH1 up to URLPATH(max_urls - 1). "??" and "" answers are skipped, so the
-            ' list has no gaps even when the URLPATH numbers do.
+            ' Reads URLPATH1 up to URLPATH(max_urls - 1). "??" and blank answers, such as the " " a
+            ' removed picture leaves, are skipped, so the list has no gaps even when the URLPATH
+            ' numbers do.
             Do While wcnt < max_urls
 
                 result = searchnodes("/ROOT/EVENT", "EVENT", "EVENTTYPE", "EVENTID", my_event_key, "STAMP", MY_Choice, "URLPATH" & wcnt, "F", "")
-                If result <> "??" And result <> "" Then
+                If result <> "??" And LTrim(RTrim(result)) <> "" Then
                     list2.Items.Add(result)
                     ' Row ucnt lines up with list2 item ucnt. command7 relies on this to turn
                     ' SelectedIndex back into the URLPATH number. Example: with URLPATH2 empty,
@@ -134,13 +135,16 @@ Public Class urlform
         End If
 
 
+        ' A path that Dir refuses makes the handler just exit and leave the previous preview.
+        On Error GoTo errexit
         ' Dir returns "" when no file matches, and the preview is then cleared.
         MyFile = Dir(tmpFile)   ' Retrieve the first entry.
 
-        ' A file that is not a readable image makes FromFile fail. The handler then just exits and
-        ' leaves the previous preview.
-        On Error GoTo errexit
         If MyFile <> "" Then
+            ' The previous preview is released first, so a file that is not a readable image, or
+            ' the folder itself when the box is empty, leaves the box blank.
+            If Not (PictureBox1.Image Is Nothing) Then PictureBox1.Image.Dispose()
+            PictureBox1.Image = Nothing
             PictureBox1.Image = Image.FromFile(tmpFile)
         Else
             If Not (PictureBox1.Image Is Nothing) Then
@@ -300,9 +304,9 @@ errexit:
             OpenFileDialog1.Filter = "pictures|*.gif;*.jpg;*.bmp;*.tif|All files|*.*"
 
         End If
-        ' The dialog result is not checked. Whatever FileName holds afterwards is copied, which
+        ' A cancelled dialog leaves the typed name. Otherwise the chosen name is copied, which
         ' also fires the preview.
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
 
         eventurl.Text = OpenFileDialog1.FileName

@@ -120,6 +120,7 @@ Public Class DetailAndPictureTests
         Raise(pictures, "command7_Click")
         Assert.AreEqual({"Are you sure that you will remove this picture from the event ?", "Picture is now removed from the event !"}, Messages)
         StringAssert.Contains("<URLPATH1> </URLPATH1>", ReadFile("MGA.xml"))
+        Assert.IsEmpty(pictures.list2.Items)
     End Sub
 
     <Test>
