@@ -708,9 +708,6 @@ Public Class EventForm
         Dim MY_Choice_Save As String
         Error_Flag = "N"
         MY_Choice_Save = MY_Choice
-        ' Formatted here because check_event_input may not have run yet when this button is used
-        ' on an existing event.
-        eventdate2 = eventdate.Value.ToString("dd-MM-yyyy")
         ' An existing event's lines are keyed on the stored key the form was opened with, which for
         ' to-do events holds "01-01-0001" and "?". A new event's key is rebuilt below once created.
         save_key = my_event_key
@@ -726,8 +723,9 @@ Public Class EventForm
                 If Error_Flag = "Y" Then Exit Sub
                 command2.Visible = False
                 MY_Choice_Save = my_event_type
-                save_key = MY_Choice_Save & "-" & eventdate2 & " " & my_event_km
+                ' eventdate2 holds the date check_event_input formatted during command2_Click.
                 my_event_key = MY_Choice_Save & "-" & eventdate2 & " " & my_event_km
+                save_key = my_event_key
             End If
             If antwoord = 7 Then Exit Sub
         End If
