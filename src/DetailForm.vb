@@ -307,7 +307,7 @@ Public Class DetailForm
 
     Private Sub command3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles command3.Click
         'delete detail line
-        Dim send As String
+        Dim answer As String
 
         If Val(Label8.Text) < 1 Then
 
@@ -320,13 +320,12 @@ Public Class DetailForm
 
 
             If Mid(MY_Language, 1, 2) = "Da" Then
-                ' send holds the MsgBox answer as text. The comparison with vbNo converts it back
-                ' to a number.
-                send = MsgBox("Vil du fjerne dette denne detail-linie ?", MsgBoxStyle.YesNo)
+                ' The answer is held as text. The comparison with vbNo converts it back to a number.
+                answer = MsgBox("Vil du fjerne dette denne detail-linie ?", MsgBoxStyle.YesNo)
             Else
-                send = MsgBox("Are you sure that you will delete this detail-line ?", MsgBoxStyle.YesNo)
+                answer = MsgBox("Are you sure that you will delete this detail-line ?", MsgBoxStyle.YesNo)
             End If
-            If send = vbNo Then
+            If answer = vbNo Then
                 Exit Sub
             Else
                 ' The same five element names as in create and update are removed, all for line

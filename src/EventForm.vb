@@ -652,17 +652,17 @@ Public Class EventForm
         'block for billederne
         Error_Flag = "N"
         Dim MY_Choice_Save As String = MY_Choice
-        Dim antwoordx As String
+        Dim answer As String
 
         ' command2.Visible is True only in create mode. Modes "E" and "S" hide it in
         ' EventForm_Shown.
         If command2.Visible = True Then
             If Mid(MY_Language, 1, 2) = "Da" Then
-                antwoordx = MsgBox("For at lægge billeder på denne begivenhed vil den blive oprette først! Er det ok ?", vbYesNo)
+                answer = MsgBox("For at lægge billeder på denne begivenhed vil den blive oprette først! Er det ok ?", vbYesNo)
             Else
-                antwoordx = MsgBox("To go to the screen for handling pictures, this new event has to be created firstly. It this ok ?", vbYesNo)
+                answer = MsgBox("To go to the screen for handling pictures, this new event has to be created firstly. It this ok ?", vbYesNo)
             End If
-            If antwoordx = vbYes Then
+            If answer = vbYes Then
                 ' command2_Click validates and saves the new event. It then clears eventkm, reruns
                 ' EventForm_Load (which sets MY_Choice to "?") and closes the form. That is why
                 ' the key below is rebuilt from values kept aside before the call and from
@@ -679,8 +679,8 @@ Public Class EventForm
                 MY_Choice_Save = my_event_type
                 my_event_key = MY_Choice_Save & "-" & eventdate2 & " " & my_event_km
             End If
-            ' 7 is vbNo, and a No leaves without opening the picture screen.
-            If antwoordx = 7 Then Exit Sub
+            ' A No leaves without opening the picture screen.
+            If answer = vbNo Then Exit Sub
         End If
         ' Restores the type that EventForm_Load, run inside command2_Click, overwrote with "?".
         MY_Choice = MY_Choice_Save
@@ -704,7 +704,7 @@ Public Class EventForm
     Private Sub command6_click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles command6.Click
         'block for detalje-linier
         '------------------------
-        Dim antwoord As String
+        Dim answer As String
         Dim MY_Choice_Save As String
         Error_Flag = "N"
         MY_Choice_Save = MY_Choice
@@ -714,11 +714,11 @@ Public Class EventForm
 
         If command2.Visible = True Then
             If Mid(MY_Language, 1, 2) = "Da" Then
-                antwoord = MsgBox("For at lægge billeder på denne begivenhed vil den blive oprette først! Er det ok ?", vbYesNo)
+                answer = MsgBox("For at lægge billeder på denne begivenhed vil den blive oprette først! Er det ok ?", vbYesNo)
             Else
-                antwoord = MsgBox("To go to the screen for handling pictures, this new event has to be created firstly. It this ok ?", vbYesNo)
+                answer = MsgBox("To go to the screen for handling pictures, this new event has to be created firstly. It this ok ?", vbYesNo)
             End If
-            If antwoord = vbYes Then
+            If answer = vbYes Then
                 command2_Click(command2, New System.EventArgs())
                 If Error_Flag = "Y" Then Exit Sub
                 command2.Visible = False
@@ -727,7 +727,7 @@ Public Class EventForm
                 my_event_key = MY_Choice_Save & "-" & eventdate2 & " " & my_event_km
                 save_key = my_event_key
             End If
-            If antwoord = 7 Then Exit Sub
+            If answer = vbNo Then Exit Sub
         End If
 
 
@@ -1423,13 +1423,13 @@ Public Class EventForm
 
         Else
             If Mid(MY_Language, 1, 2) = "Da" Then
-                Dim antwoor As String
-                antwoor = MsgBox("Vil du slette denne begivenheden ?", vbYesNo)
-                If antwoor = 7 Then Exit Sub
+                Dim answer As String
+                answer = MsgBox("Vil du slette denne begivenheden ?", vbYesNo)
+                If answer = vbNo Then Exit Sub
             Else
-                Dim antwoor As String
-                antwoor = MsgBox("Are you sure that you will delete this event ?", vbYesNo)
-                If antwoor = 7 Then Exit Sub
+                Dim answer As String
+                answer = MsgBox("Are you sure that you will delete this event ?", vbYesNo)
+                If answer = vbNo Then Exit Sub
             End If
             result = searchnodes("/ROOT/EVENT", "EVENT", "EVENTTYPE", "EVENTID", _
             MY_Choice & "-" & eventdate2 & " " & eventkm.Text, "STAMP", MY_Choice, _

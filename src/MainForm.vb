@@ -33,7 +33,7 @@ Public Class MainForm
 
         Dim mysm As String
         Dim filename As String
-        Dim message As String
+        Dim answer As String
         Dim licensekey As Double
         Dim MYlicensekey As Double
         Dim wow As String
@@ -117,9 +117,8 @@ nopicfile:
             ' the user is sent to setup and the licence messages are suppressed.
             If Mid(MY_Language, 1, 2) <> "Da" And Mid(MY_Language, 1, 2) <> "En" Then
                 wow = "N"
-                message = MsgBox("Du mangler at sætte sproget under menuen 'Opsætning' Det skal du gøre nu !" + Chr(13) + Chr(13) + "You have to set the language in 'SETUP' !. You will be guided into it now", MsgBoxStyle.YesNo)
-                ' 6 is the Yes answer of a YesNo MsgBox.
-                If message = 6 Then
+                answer = MsgBox("Du mangler at sætte sproget under menuen 'Opsætning' Det skal du gøre nu !" + Chr(13) + Chr(13) + "You have to set the language in 'SETUP' !. You will be guided into it now", MsgBoxStyle.YesNo)
+                If answer = MsgBoxResult.Yes Then
                     setupform.Show()
                 End If
 

@@ -9,20 +9,20 @@ Partial Public Class stamform
         ' Only the value "Y" counts as unsaved edits; anything else, including an unset flag,
         ' closes at once without asking.
         If key_pressed = "Y" Then
-            Dim vejrmeldinger As String
+            Dim answer As String
             ' Any language setting starting with "Da" gets the Danish prompt; every other setting
             ' gets English.
             If Mid(MY_Language, 1, 2) = "Da" Then
 
-                vejrmeldinger = MsgBox("Du har rettet stamoplysninger ! Vil du gemme disse rettelser ?", MsgBoxStyle.YesNo)
+                answer = MsgBox("Du har rettet stamoplysninger ! Vil du gemme disse rettelser ?", MsgBoxStyle.YesNo)
 
             Else
 
-                vejrmeldinger = MsgBox("You have changed settings for this vehicle ! Will you save these changes ?", MsgBoxStyle.YesNo)
+                answer = MsgBox("You have changed settings for this vehicle ! Will you save these changes ?", MsgBoxStyle.YesNo)
 
             End If
 
-            If vejrmeldinger = MsgBoxResult.Yes Then
+            If answer = MsgBoxResult.Yes Then
 
                 ' Reuses the save button's handler so saving from here follows the same path as
                 ' clicking Save.
