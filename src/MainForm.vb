@@ -31,7 +31,7 @@ Public Class MainForm
 
     Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim mysm As String
+        Dim setupfile As String
         Dim filename As String
         Dim answer As String
         Dim licensekey As Double
@@ -53,9 +53,9 @@ Public Class MainForm
 
         ' Check for setup !
 
-        mysm = My.Application.Info.DirectoryPath + "\" + "setup.xxml"
+        setupfile = My.Application.Info.DirectoryPath + "\" + "setup.xxml"
 
-        Dim connectionString As String
+        Dim welcome As String
         Dim picfile As String
 
         ReleaseObjects()
@@ -64,10 +64,10 @@ Public Class MainForm
 
         wow = "Y"
 
-        If xmldoc.load(mysm) Then
+        If xmldoc.load(setupfile) Then
 
             MY_Language = FindNodeText("/ROOT/EVENT", "STAM", "LANGUAGE", "?")
-            connectionString = FindNodeText("/ROOT/EVENT", "STAM", "WELCOME", "?")
+            welcome = FindNodeText("/ROOT/EVENT", "STAM", "WELCOME", "?")
 
             Label6.Text = (FindNodeText("/ROOT/EVENT", "STAM", "LICENSENAME", "?"))
             MY_licensename = Label6.Text
@@ -79,10 +79,10 @@ Public Class MainForm
 
             ' A WELCOME value with no path separator (a backslash on Windows) is taken as relative to
             ' the program folder. For example, "car.jpg" becomes the program folder plus "\car.jpg".
-            If InStr(connectionString, IO.Path.DirectorySeparatorChar) = 0 Then
-                picfile = My.Application.Info.DirectoryPath + IO.Path.DirectorySeparatorChar + connectionString
+            If InStr(welcome, IO.Path.DirectorySeparatorChar) = 0 Then
+                picfile = My.Application.Info.DirectoryPath + IO.Path.DirectorySeparatorChar + welcome
             Else
-                picfile = connectionString
+                picfile = welcome
             End If
 
             MyFile = Dir$(picfile)
@@ -256,18 +256,12 @@ nopicfile:
     Private Sub Command3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command3.Click
 
         ' User wishes to add new vehicle
-        Dim YESORNO As Boolean
-        Dim thevalue As String
-
 
 
         Text1.Text = UCase(Text1.Text)
-        ' The trimmed value is only used to reject a blank name. The file name below is built from
+        ' The trimmed name is only used to reject a blank name. The file name below is built from
         ' Text1.Text, which is already upper-cased.
-        thevalue = LTrim(RTrim(Me.Text1.Text))
-
-
-        If thevalue = "" Then
+        If LTrim(RTrim(Me.Text1.Text)) = "" Then
 
             If Mid(UCase(MY_Language), 1, 2) = "DA" Then
                 MsgBox("Indtast navnet for det nye køretøj")
@@ -288,10 +282,7 @@ nopicfile:
         ReleaseObjects()
         odoc = New MSXML2.DOMDocument()
         ' A file that is there but does not load counts as existing too, so it is not overwritten.
-        YESORNO = odoc.load(XMLOUTPATH) Or Dir$(XMLOUTPATH) <> ""
-
-
-        If YESORNO = True Then
+        If odoc.load(XMLOUTPATH) Or Dir$(XMLOUTPATH) <> "" Then
 
             ' vehicle aleady exists
 
@@ -327,8 +318,7 @@ nopicfile:
             Text1.Text = ""
             File1.Refresh()
 
-            YESORNO = (Mid(MY_Language, 1, 2)) = "Da"
-            If YESORNO = True Then
+            If Mid(MY_Language, 1, 2) = "Da" Then
                 MsgBox("Køretøj er nu oprettet !" + Chr(13) + "For at starte med at arbejde på det, skal du dobbeltklikke på det i listen foroven !")
             Else
                 MsgBox("Vehicle has been added !" + Chr(13) + "To start working at it, double-click at it in the list above !")
@@ -398,8 +388,7 @@ nopicfile:
     End Sub
 
     Private Sub File1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles File1.Click
-        Dim YESORNO As Integer
-        Dim connectionString As String
+        Dim welcome As String
         Dim xmlpath As String
 
         ' A click on an empty part of the list leaves SelectedItem empty. The path is then just
@@ -414,27 +403,27 @@ nopicfile:
             VehichleNameX = Mid(VehichleName, 1, Len(VehichleName) - 4)
             MyFile = ""
 
-            connectionString = FindNodeText("/ROOT/EVENT", "STAM", "WELCOME", "?")
+            welcome = FindNodeText("/ROOT/EVENT", "STAM", "WELCOME", "?")
 
             ' The length guard keeps an empty WELCOME value from turning into the bare program
             ' folder path.
-            If InStr(connectionString, IO.Path.DirectorySeparatorChar) = 0 And Len(connectionString) > 0 Then
-                connectionString = My.Application.Info.DirectoryPath + IO.Path.DirectorySeparatorChar + connectionString
+            If InStr(welcome, IO.Path.DirectorySeparatorChar) = 0 And Len(welcome) > 0 Then
+                welcome = My.Application.Info.DirectoryPath + IO.Path.DirectorySeparatorChar + welcome
             End If
 
 
-            If LTrim(RTrim(connectionString)) <> "" Then
-                MyFile = Dir$(connectionString)
+            If LTrim(RTrim(welcome)) <> "" Then
+                MyFile = Dir$(welcome)
             End If
 
-            On Error GoTo kohpicfile
+            On Error GoTo nopicfile
 
             If MyFile <> "" Then
                 ' The picture shown before is released first, so one that fails to load leaves the
                 ' box blank.
                 If (PictureBox1.Image IsNot Nothing) Then PictureBox1.Image.Dispose()
                 PictureBox1.Image = Nothing
-                PictureBox1.Image = Image.FromFile(connectionString)
+                PictureBox1.Image = Image.FromFile(welcome)
             Else
                 If (PictureBox1.Image IsNot Nothing) Then
                     PictureBox1.Image.Dispose()
@@ -446,13 +435,12 @@ nopicfile:
             ' Exit Sub keeps the normal path from falling into the error label below.
             Exit Sub
 
-kohpicfile:
+nopicfile:
 
 
             PictureBox1.Refresh()
         Else
-            YESORNO = (Mid(UCase(MY_Language), 1, 2) = "DA")
-            If YESORNO = True Then
+            If Mid(UCase(MY_Language), 1, 2) = "DA" Then
                 MsgBox("Ukendt køretøj")
             Else
                 MsgBox("Unknown vehicle")
@@ -464,10 +452,6 @@ kohpicfile:
 
     Private Sub File1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles File1.DoubleClick
 
-
-        Dim YESORNO As Boolean
-
-
         ' This compares against the exact text " Illegal copy ", spaces included. The text set by
         ' the licence checks in Form1_Load must stay identical.
         If Label6.Text <> " Illegal copy " Then
@@ -475,16 +459,13 @@ kohpicfile:
             ReleaseObjects()
             odoc = New MSXML2.DOMDocument()
             odoc.resolveExternals = False
-            YESORNO = odoc.load(XMLOUTPATH)
-
-            If YESORNO = True Then
+            If odoc.load(XMLOUTPATH) Then
                 VehichleName = Me.File1.SelectedItem
                 ' VehichleName and odoc are set before stamform opens.
                 stamform.Show()
 
             Else
-                YESORNO = (Mid(UCase(MY_Language), 1, 2) = "DA")
-                If YESORNO = True Then
+                If Mid(UCase(MY_Language), 1, 2) = "DA" Then
                     MsgBox("Ukendt køretøj")
                 Else
                     MsgBox("Unknown vehicle")
