@@ -99,7 +99,6 @@ Partial Public Class stamform
         ' The vehicle file is looked up in the program's own folder, with VehichleName appended
         ' after a backslash.
         full_vehicle_xmfile = My.Application.Info.DirectoryPath & "\" & VehichleName
-        Dim i As Integer
         Call ReleaseObjects()
         xmldoc = New MSXML2.DOMDocument()
         ' External DTDs and entities referenced by the vehicle file are not resolved while it
@@ -109,10 +108,7 @@ Partial Public Class stamform
         MY_antalevents = 0
         Dim year_month As Double
         Dim year_month_start As Double
-        Dim year_month_now As Double
-        Dim naas As Integer
-        Dim kalle() As String
-        Dim kalle_array() As Object
+        Dim child_index As Integer
         ' load returns False when the file is missing or is not well-formed XML. In that case only
         ' a message is shown: the fields keep their designer values and the grids stay unbound.
         If xmldoc.load(full_vehicle_xmfile) = True Then
@@ -209,7 +205,7 @@ Partial Public Class stamform
             If Val(maxkm.Text) = 0 Or Val(maxkm.Text) < ProgressBar3.Minimum Then
                 ProgressBar3.Value = ProgressBar3.Minimum
             Else
-                If Val(maxkm.Text) > Val(ProgressBar3.Maximum) Then
+                If Val(maxkm.Text) > ProgressBar3.Maximum Then
                     ProgressBar3.Value = ProgressBar3.Maximum
                 Else
                     ProgressBar3.Value = Val(maxkm.Text)
@@ -225,8 +221,8 @@ Partial Public Class stamform
             year_month = year_month + Val(Mid(Now().ToString("dd-MM-yyyy"), 4, 2))
             ' The time bar starts at the month of the last service date; the day of the month is
             ' ignored.
-            year_month_start = Val(Mid(CStr(alertlastdate1.Value.ToString("dd-MM-yyyy")), 7, 4)) * 12
-            year_month_start = year_month_start + Val(Mid(CStr(alertlastdate1.Value.ToString("dd-MM-yyyy")), 4, 2))
+            year_month_start = Val(Mid(alertlastdate1.Value.ToString("dd-MM-yyyy"), 7, 4)) * 12
+            year_month_start = year_month_start + Val(Mid(alertlastdate1.Value.ToString("dd-MM-yyyy"), 4, 2))
             ' get current year and month
             ProgressBar2.Minimum = year_month_start
             ' The bar spans the interval in months. For example, a last service 10 months ago with
@@ -237,7 +233,7 @@ Partial Public Class stamform
             If year_month = 0 Or year_month < ProgressBar2.Minimum Then
                 ProgressBar2.Value = ProgressBar2.Minimum
             Else
-                If year_month > Val(ProgressBar2.Maximum) Then
+                If year_month > ProgressBar2.Maximum Then
                     ProgressBar2.Value = ProgressBar2.Maximum
                 Else
                     ProgressBar2.Value = year_month
@@ -248,15 +244,15 @@ Partial Public Class stamform
             ' the first task.
             year_month = Val(Mid(Now().ToString("dd-MM-yyyy"), 7, 4)) * 12
             year_month = year_month + Val(Mid(Now().ToString("dd-MM-yyyy"), 4, 2))
-            year_month_start = Val(Mid(CStr(alertlastdate2.Value.ToString("dd-MM-yyyy")), 7, 4)) * 12
-            year_month_start = year_month_start + Val(Mid(CStr(alertlastdate2.Value.ToString("dd-MM-yyyy")), 4, 2))
+            year_month_start = Val(Mid(alertlastdate2.Value.ToString("dd-MM-yyyy"), 7, 4)) * 12
+            year_month_start = year_month_start + Val(Mid(alertlastdate2.Value.ToString("dd-MM-yyyy"), 4, 2))
             ' get current year and month
             ProgressBar4.Minimum = year_month_start
             ProgressBar4.Maximum = ProgressBar4.Minimum + Val(alertmonths2.Text)
             If year_month = 0 Or year_month < ProgressBar4.Minimum Then
                 ProgressBar4.Value = ProgressBar4.Minimum
             Else
-                If year_month > Val(ProgressBar4.Maximum) Then
+                If year_month > ProgressBar4.Maximum Then
                     ProgressBar4.Value = ProgressBar4.Maximum
                 Else
                     ProgressBar4.Value = year_month
@@ -323,8 +319,8 @@ Partial Public Class stamform
                         nodelist = objxmldomnode.childNodes ' get a nodetype nodelist (may not contain ATTRIBS)
                         ' childNodes can also hold text or comment nodes. Their names never match
                         ' the tests below, so they are passed over.
-                        For naas = 0 To nodelist.length - 1
-                            xxnode = objxmldomnode.childNodes.Item(naas)
+                        For child_index = 0 To nodelist.length - 1
+                            xxnode = objxmldomnode.childNodes.Item(child_index)
                             If xxnode.nodeName = "EVENTTYPE" Then
                                 workerx = xxnode.getAttribute("STAMP")
                                 ' An EVENTTYPE with an empty STAMP does not set the date, mileage
