@@ -80,7 +80,7 @@ Public Class EventForm
     ''' reads one child field of that event. A field that is not stored comes back as "??".
     ''' </summary>
     Private Sub fill_screen()
-        Dim XB As Integer = 0
+        Dim url_count As Integer = 0
 
         ' km_start is reset here so no value from a previous event remains if the read below
         ' fails.
@@ -140,17 +140,17 @@ Public Class EventForm
             result = searchnodes("/ROOT/EVENT", "EVENT", "EVENTTYPE", "EVENTID", my_event_key, "STAMP", MY_Choice, _
             "URLPATH" & wcnt, "F", "")
             If result <> "??" And LTrim(RTrim(result)) <> "" Then
-                XB = XB + 1
-                url_tab(XB, 1) = result
+                url_count = url_count + 1
+                url_tab(url_count, 1) = result
                 ' Column 2 keeps the original URLPATH slot number, because the row numbers no
                 ' longer match the slots after packing.
-                url_tab(XB, 2) = wcnt
+                url_tab(url_count, 2) = wcnt
             End If
             wcnt = wcnt + 1
         End While
         ' The scroll range is 1 to the number of pictures found, so the scroll value can be used
         ' directly as a url_tab row.
-        VScrollBar1.Maximum = XB
+        VScrollBar1.Maximum = url_count
 
         'blank billedBOX eller vsisbilelde
         PictureBox1.Image = Nothing
@@ -159,14 +159,14 @@ Public Class EventForm
         PictureBox1.Refresh()
 
         ' This count is the number of non-empty picture slots, not the highest slot number.
-        antal_urls.Text = XB
+        antal_urls.Text = url_count
         'vi finder detailjer- og det samme gælder URL-urne
         resultx = ""
         ' "F" is passed on the first call only and "N" on the calls after it. The loop stops when
         ' FindDetail returns "?", and the last other value it returned is shown as the detail
         ' count.
         readsw = "F"
-        XB = 0
+        url_count = 0
 
         antal_det.Text = 0
         While resultx <> "?"

@@ -187,13 +187,13 @@ Module Module1
                                                 FindDetail = Mid(xynode.nodeName, pos + 1)
                                                 If opret_ret_dis = "F" Then
                                                     foundn_sw = "Y"
-                                                    GoTo xxx
+                                                    GoTo keep_result
                                                 ElseIf opret_ret_dis = "N" Then
                                                     ' This is a string comparison, so "10" sorts before
                                                     ' "9".
                                                     If mytext < FindDetail Then
                                                         foundn_sw = "Y"
-                                                        GoTo xxx
+                                                        GoTo keep_result
                                                     End If
                                                 End If
                                             ElseIf opret_ret_dis = "S" Or opret_ret_dis = "U" Or opret_ret_dis = "D" Then
@@ -201,7 +201,7 @@ Module Module1
                                                     If opret_ret_dis = "S" Then
                                                         FindDetail = xynode.text
                                                         foundn_sw = "Y"
-                                                        GoTo xxx
+                                                        GoTo keep_result
                                                     ElseIf opret_ret_dis = "U" Then
                                                         xynode.text = New_value
                                                         ccccNode.replaceChild(xnode, xnode)
@@ -213,7 +213,7 @@ Module Module1
                                                         ' shifted by the removal is read.
                                                         xnode.removeChild(xynode)
                                                         FindDetail = "DELETET"
-                                                        GoTo xxx
+                                                        GoTo keep_result
                                                     End If
                                                 End If
                                             End If
@@ -239,7 +239,7 @@ Module Module1
         If found_sw = "N" Or foundn_sw = "N" Then
             FindDetail = "?" 'IKKE FUNDET
         End If
-xxx:
+keep_result:
     End Function
 
     '************************************************************************************************************************
@@ -355,12 +355,12 @@ xxx:
       ByVal Attribname As String, ByVal Attribvalue As String, ByVal attribname1 As String, ByVal Text As String)
 
         root = xmldoc.documentElement
-        Dim xxxnode As Object = xmldoc.createElement(Node_level)
-        xxxnode.setAttribute(Attribname, Text)
+        Dim eventnode As Object = xmldoc.createElement(Node_level)
+        eventnode.setAttribute(Attribname, Text)
         fnode = xmldoc.createElement(Elemname)
         fnode.setAttribute(attribname1, Attribvalue)
-        xxxnode.appendChild(fnode)
-        root.appendChild(xxxnode)
+        eventnode.appendChild(fnode)
+        root.appendChild(eventnode)
     End Sub
 
     '*****************************************************************************************************************************************
@@ -652,7 +652,7 @@ ByVal Newnode As String, ByVal NewAttrib As String, ByVal Attrib_value As String
      ByVal Attribname As String, ByVal Attribvalue As String, ByVal attribname1 As String, _
      ByVal Text As String, ByVal subnode As String, ByVal opret_ret_dis As String, ByVal NewText As String) As String
 
-        ' "??" is the result for a key that exists with no subnode, and 641 relies on it, so it is
+        ' "??" is the result for a key that exists with no subnode, and U mode relies on it, so it is
         ' refused as a new value.
         If NewText = "??" Then
             If Mid(MY_Language, 1, 2) = "Da" Then
@@ -735,15 +735,15 @@ ByVal Newnode As String, ByVal NewAttrib As String, ByVal Attrib_value As String
                                 ccccNode.appendChild(cnode)
                                 searchnodes = NewText
                             End If
-                            GoTo nextobjxmldomnodess
+                            GoTo next_node
                         End If
                         ' Only the first Elemname child of each node is examined.
-                        GoTo nextobjxmldomnodess
+                        GoTo next_node
 
                     End If
                 Next
             End If
-nextobjxmldomnodess:
+next_node:
             objxmldomnode = objnodelist.nextNode()
 
         Loop
