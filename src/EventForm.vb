@@ -374,10 +374,10 @@ Public Class EventForm
 
         ' initialisate URL-table
         wcnt = 0
-        ' Rows 0 to 500 are cleared so paths from a previously shown event do not appear in the
-        ' previews or the viewer. The scroll bar stands at row 0 for an event with no pictures,
-        ' and the picture screen fills its list from row 0.
-        While wcnt <= 500
+        ' Rows 0 to max_urls are cleared so paths from a previously shown event do not appear in
+        ' the previews or the viewer. The scroll bar stands at row 0 for an event with no
+        ' pictures, and the picture screen fills its list from row 0.
+        While wcnt <= max_urls
             url_tab(wcnt, 1) = ""
             url_tab(wcnt, 2) = ""
             wcnt = wcnt + 1

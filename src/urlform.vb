@@ -201,7 +201,7 @@ errexit:
                 If my_event_key <> "?" Then
                     ' Finds the first URLPATH slot that answers "??". A removed picture leaves " "
                     ' in its slot, which is not "??", so that slot is not reused here.
-                    Do While wcnt < 500
+                    Do While wcnt < max_urls
 
                         result = searchnodes("/ROOT/EVENT", "EVENT", "EVENTTYPE", "EVENTID", my_event_key, "STAMP", MY_Choice, "URLPATH" & wcnt, "F", "")
                         If result = "??" Then
@@ -210,9 +210,9 @@ errexit:
                         wcnt = wcnt + 1
                     Loop
 
-                    ' wcnt only reaches 500 when URLPATH1 to URLPATH499 all answered something
-                    ' other than "??".
-                    If wcnt > 499 Then
+                    ' wcnt only reaches max_urls when URLPATH1 to URLPATH(max_urls - 1) all
+                    ' answered something other than "??".
+                    If wcnt > max_urls - 1 Then
                         If Mid(MY_Language, 1, 2) = "Da" Then
                             MsgBox("Max 500 billeder per begivenhed, desværre !")
                         Else
