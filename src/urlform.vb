@@ -353,8 +353,6 @@ errexit:
         MyFile = pathname
         If InStr(MyFile, IO.Path.DirectorySeparatorChar) = 0 Then
             MyFile = My.Application.Info.DirectoryPath & IO.Path.DirectorySeparatorChar & MyFile
-        Else
-            MyFile = MyFile
         End If
 
         ' Only used to check that the file exists. pathname, not MyFile, is passed to the viewer.
