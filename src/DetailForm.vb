@@ -77,7 +77,7 @@ Public Class DetailForm
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles command5.Click
+    Private Sub command5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles command5.Click
         'Create new detail
         result = "XX"
         check_detail_input()

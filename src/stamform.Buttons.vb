@@ -51,7 +51,7 @@ Partial Public Class stamform
 
     End Sub
 
-    Private Sub TextBox1_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles welcome1.TextChanged
+    Private Sub welcome1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles welcome1.TextChanged
         key_pressed = "Y"
         If Mid(welcome1.Text, 1, Len(My.Application.Info.DirectoryPath)) = My.Application.Info.DirectoryPath Then
             ' Setting Text here raises this handler again. On the second pass the text no longer

@@ -217,7 +217,7 @@ Partial Public Class stamform
     ''' Copies the values staged by the last grid click into the globals that urlform reads. A grid
     ''' click alone never changes MY_Choice or my_event_key. Only choosing this item does.
     ''' </summary>
-    Private Sub BilederRilBegivenhedToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click
+    Private Sub ToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click
         MY_Choice = MY_ChoiceX
         my_event_key = MY_Event_KeyX
         ' Opens urlform without blocking. This form stays usable while it is open.
@@ -228,15 +228,15 @@ Partial Public Class stamform
 
     End Sub
 
-    Private Sub TextBox2_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles enginesize.TextChanged
+    Private Sub enginesize_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles enginesize.TextChanged
         key_pressed = "Y"
     End Sub
 
-    Private Sub TextBox4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tyresize.TextChanged
+    Private Sub tyresize_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tyresize.TextChanged
         key_pressed = "Y"
     End Sub
 
-    Private Sub TextBox5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles weigth1.TextChanged
+    Private Sub weigth1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles weigth1.TextChanged
         key_pressed = "Y"
     End Sub
 
@@ -244,7 +244,7 @@ Partial Public Class stamform
 
     End Sub
 
-    Private Sub TextBox3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles performance.TextChanged
+    Private Sub performance_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles performance.TextChanged
         key_pressed = "Y"
     End Sub
 
@@ -276,11 +276,11 @@ Partial Public Class stamform
 
     End Sub
 
-    Private Sub TextBox3_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles alertmilage1.TextChanged
+    Private Sub alertmilage1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles alertmilage1.TextChanged
         key_pressed = "Y"
     End Sub
 
-    Private Sub TextBox5_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles alertlastmilage1.TextChanged
+    Private Sub alertlastmilage1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles alertlastmilage1.TextChanged
         key_pressed = "Y"
     End Sub
 
@@ -300,7 +300,7 @@ Partial Public Class stamform
         key_pressed = "Y"
     End Sub
 
-    Private Sub TextBox8_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles alertmilage2.TextChanged
+    Private Sub alertmilage2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles alertmilage2.TextChanged
         key_pressed = "Y"
     End Sub
 
@@ -397,7 +397,7 @@ Partial Public Class stamform
     ''' <summary>
     ''' Date pickers report edits through ValueChanged, so this marks the form as changed.
     ''' </summary>
-    Private Sub DateTimePicker1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles forstreg.ValueChanged
+    Private Sub forstreg_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles forstreg.ValueChanged
         key_pressed = "Y"
     End Sub
 

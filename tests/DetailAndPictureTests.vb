@@ -27,7 +27,7 @@ Public Class DetailAndPictureTests
     Private Function OpenPictures() As urlform
         Dim vehicle As stamform = OpenVehicle(Stam & EventXml("LOG", "01-03-2020", "39000", "Bought it", "100", "<URLPATH1>car.jpg</URLPATH1>"))
         ClickRow(vehicle, vehicle.DataGridView_log, 0)
-        Raise(vehicle, "BilederRilBegivenhedToolStripMenuItem_Click")
+        Raise(vehicle, "ToolStripMenuItem4_Click")
         Return Application.OpenForms.OfType(Of urlform).Single()
     End Function
 
@@ -36,7 +36,7 @@ Public Class DetailAndPictureTests
         Dim details As DetailForm = OpenDetails()
         Assert.AreEqual({"Pads   ¤1"}, details.list2.Items)
         Fill(details, "Brake fluid", "1", "45")
-        Raise(details, "Button1_Click")
+        Raise(details, "command5_Click")
         Assert.AreEqual({"Detail-line has been added"}, Messages)
         StringAssert.Contains("<DETAIL_PRICE_1>120</DETAIL_PRICE_1><DETAIL_TEXT_2>Brake fluid</DETAIL_TEXT_2><DETAIL_PARTNMB_2>B-7</DETAIL_PARTNMB_2>" &
                               "<DETAIL_SUPP_2>Moss</DETAIL_SUPP_2><DETAIL_NMB_2>1</DETAIL_NMB_2><DETAIL_PRICE_2>45</DETAIL_PRICE_2></DETAIL_LINES>", ReadFile("MGA.xml"))
@@ -49,11 +49,11 @@ Public Class DetailAndPictureTests
         Dim details As DetailForm = OpenDetails()
         Dim before As String = ReadFile("MGA.xml")
         Fill(details, " ", "1", "45")
-        Raise(details, "Button1_Click")
+        Raise(details, "command5_Click")
         Fill(details, "Brake fluid", "1.5", "45")
-        Raise(details, "Button1_Click")
+        Raise(details, "command5_Click")
         Fill(details, "Brake fluid", "1", "45,50")
-        Raise(details, "Button1_Click")
+        Raise(details, "command5_Click")
         Assert.AreEqual({"You have type in a text for a detail-line to be able to add", "Error in quantity. Must be a whole number without decimalpoint.",
                          "Error in price. Must be a whole number without decimalpoint and thousand-separators."}, Messages)
         Assert.AreEqual(before, ReadFile("MGA.xml"))
@@ -97,7 +97,7 @@ Public Class DetailAndPictureTests
         Dim details As DetailForm = Application.OpenForms.OfType(Of DetailForm).Single()
         Assert.AreEqual({"Pads   ¤1"}, details.list2.Items)
         Fill(details, "Spare wheel", "1", "45")
-        Raise(details, "Button1_Click")
+        Raise(details, "command5_Click")
         StringAssert.Contains("<DETAIL_PRICE_1>120</DETAIL_PRICE_1><DETAIL_TEXT_2>Spare wheel</DETAIL_TEXT_2>", ReadFile("MGA.xml"))
     End Sub
 

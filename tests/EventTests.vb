@@ -100,7 +100,7 @@ Public Class EventTests
         screen.Close()
 
         ' After the log's picture screen, an event without pictures shows none.
-        Raise(vehicle, "BilederRilBegivenhedToolStripMenuItem_Click")
+        Raise(vehicle, "ToolStripMenuItem4_Click")
         Application.OpenForms.OfType(Of urlform).Single().Close()
         ClickRow(vehicle, vehicle.DataGridView_rep, 0)
         Assert.IsNull(OpenEvent(vehicle, "ToolStripMenuItem1_Click").PictureBox1.Image)
@@ -123,7 +123,7 @@ Public Class EventTests
         details.det_text.Text = "Clutch plate"
         details.det_antal.Text = "1"
         details.det_pris.Text = "1500"
-        Raise(details, "Button1_Click")
+        Raise(details, "command5_Click")
         Assert.AreEqual("Detail-line has been added", Messages.Last())
         StringAssert.Contains(EventXml("REPAIR", "01-06-2021", "12500", "New clutch", "3000", "<QUANTITY></QUANTITY><MILAGE_START></MILAGE_START><DETAIL_LINES><DETAIL_TEXT_1>Clutch plate</DETAIL_TEXT_1>" &
                               "<DETAIL_PARTNMB_1></DETAIL_PARTNMB_1><DETAIL_SUPP_1></DETAIL_SUPP_1><DETAIL_NMB_1>1</DETAIL_NMB_1><DETAIL_PRICE_1>1500</DETAIL_PRICE_1></DETAIL_LINES>"), ReadFile("MGA.xml"))
