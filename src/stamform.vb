@@ -66,7 +66,7 @@ Partial Public Class stamform
     ''' These initialisers run after the base Form constructor and before InitializeComponent, so
     ''' every table exists before any control is created. Each string becomes the table's TableName,
     ''' and anything that finds a table by name must use it exactly as written here, such as
-    ''' "Tanknng" for dt_tankning.
+    ''' "Tankning" for dt_tankning.
     ''' </summary>
     Dim dt_all As New DataTable("All")
     Dim dt_rep As New DataTable("Rep")
@@ -78,7 +78,7 @@ Partial Public Class stamform
     ''' tables have such a counter.
     ''' </summary>
     Dim is_there_mangler As Integer
-    Dim dt_tankning As New DataTable("Tanknng")
+    Dim dt_tankning As New DataTable("Tankning")
     Dim dt_arrangement As New DataTable("Arrangement")
     Dim dt_kontakt As New DataTable("Kontakt")
     Dim is_there_kontakt As Integer
